@@ -163,14 +163,15 @@ ErrHandler:
 		Dim I As Short
 		
 		If mCol.Count > 0 Then
-            Serialize = New Object(mCol.Count + 1) {}
-            Serialize(1) = iDisplayValueSelection    'Indicates which display field to use.
+            Dim objTransfer As Object() = New Object(mCol.Count + 1) {}
+            objTransfer(1) = iDisplayValueSelection    'Indicates which display field to use.
             Dim lpCopyPnt As clsListItem
             I = 2
             For	Each lpCopyPnt In mCol
-                Serialize(I) = lpCopyPnt.Serialize
+                objTransfer(I) = lpCopyPnt.Serialize
                 I = I + 1
             Next
+            Serialize = objTransfer
 		End If
 	End Function
 	
@@ -186,7 +187,7 @@ ErrHandler:
 		
 		I = UBound(Stream)
 		'UPGRADE_WARNING: Couldn't resolve default property of object Stream(1). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		If CInt(VarType(Stream(1))) = CInt(vbShort) Then
+		If CInt(VarType(Stream(1))) = CInt(VariantType.Short) Then
 			'UPGRADE_WARNING: Couldn't resolve default property of object Stream(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 			iDisplayValueSelection = Stream(1)
 			For	J As Short = 2 To I
@@ -257,5 +258,9 @@ ErrHandler:
 		'destroy collection
 		'UPGRADE_NOTE: Object mCol may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
 		mCol = Nothing
+	End Sub
+	Protected Overrides Sub Finalize()
+		Class_Terminate_Renamed()
+		MyBase.Finalize()
 	End Sub
 End Class

@@ -6,6 +6,21 @@ Option Explicit On
 
     Private mCol As Collection
 
+    ''' <summary>
+    ''' Adds a range under sKey; an empty key adds it without one, as clsListItems.Add does.
+    ''' </summary>
+    Public Function Add(ByRef sKey As String, ByRef Min As Object, ByRef Max As Object) As clsRange
+        Dim objNewRange As New clsRange
+        objNewRange.Key = sKey
+        objNewRange.Min = Min
+        objNewRange.Max = Max
+        If Len(sKey) = 0 Then
+            mCol.Add(objNewRange)
+        Else
+            mCol.Add(objNewRange, sKey)
+        End If
+        Add = objNewRange
+    End Function
 
     ''' <summary>
     ''' Returns Nothing for an empty list, otherwise a Count+1 array with slot 0 empty and one
@@ -35,7 +50,7 @@ Option Explicit On
 	End Property
 	
 	Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-		
+		GetEnumerator = mCol.GetEnumerator
 	End Function
 #End Region
 

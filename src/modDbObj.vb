@@ -22,6 +22,7 @@ Module modDbObj
 	'UPGRADE_NOTE: Object gDbObj may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
 	Public gDbObj As Object
 	Public DB_STRING As String
+	Public DAODBEngine_definst As New DAO.DBEngine
 	
 	Private Const SUCCESS As Short = 0
 	

@@ -7,8 +7,6 @@ Module modGeneral
 	Const mcMODULE_NAME As String = "modGeneral"
 	Public Const SUCCESS As Short = 0
 	Public Const FAILURE As Short = 1
-	Declare Function BitGet0 Lib "qpro32.dll" (ByRef flags As Object, ByVal bit As Integer) As Integer
-	Declare Function BitPack0 Lib "qpro32.dll" (ByRef flags As Object, ByVal bit As Integer, ByVal numbits As Integer, ByVal newbits As Integer) As Integer
 	Public Const APP_NAME As String = "RPS"
 	Public Const TBL_PANELNOTES As String = "PanelNotes"
 	Public gString As Object

@@ -52,4 +52,15 @@ Friend Module modRegistry
     Public Const LOCAL_MACHINE_PATH As String = "Software\Ixdalin\"
     Public Const CURRENT_USER_PATH As String = "Software\Ixdalin\RPS\"
 
+    ''' <summary>
+    ''' Reads HKEY_LOCAL_MACHINE\Software\Ixdalin\AppName\Section, value Key, as text; Default
+    ''' when the key or the value is missing.
+    ''' </summary>
+    Public Function ReadFromRegistry(ByVal AppName As String, ByVal Section As String, ByVal Key As String, ByVal [Default] As String) As String
+        Using regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(LOCAL_MACHINE_PATH & AppName & "\" & Section)
+            If regKey Is Nothing Then Return [Default]
+            Return CStr(regKey.GetValue(Key, [Default]))
+        End Using
+    End Function
+
 End Module

@@ -1,0 +1,42 @@
+' Stand-in for Microsoft.VisualBasic.Compatibility.VB6 (the VB6 compatibility library, not on
+' this machine): the members that DordeVex's files call, doing the real conversions.
+Namespace Microsoft.VisualBasic.Compatibility.VB6
+    Public Module Support
+        Private ReadOnly TwipsPerInch As Double = 1440
+
+        Private Function Dpi(ByVal horizontal As Boolean) As Double
+            Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
+                Return If(horizontal, g.DpiX, g.DpiY)
+            End Using
+        End Function
+
+        Public Function TwipsToPixelsX(ByVal X As Double) As Double
+            Return X * Dpi(True) / TwipsPerInch
+        End Function
+
+        Public Function TwipsToPixelsY(ByVal Y As Double) As Double
+            Return Y * Dpi(False) / TwipsPerInch
+        End Function
+
+        Public Function PixelsToTwipsX(ByVal X As Double) As Double
+            Return X * TwipsPerInch / Dpi(True)
+        End Function
+
+        Public Function PixelsToTwipsY(ByVal Y As Double) As Double
+            Return Y * TwipsPerInch / Dpi(False)
+        End Function
+
+        ''' <summary>A shallow copy of an array, as VB6 assigned arrays by value.</summary>
+        Public Function CopyArray(ByVal Source As Object) As Object
+            If Source Is Nothing Then Return Nothing
+            Return CType(Source, Array).Clone()
+        End Function
+
+        ''' <summary>The running program's file name without its extension (VB6 App.EXEName).</summary>
+        Public Function GetEXEName() As String
+            Dim entry = Global.System.Reflection.Assembly.GetEntryAssembly()
+            If entry Is Nothing Then Return Global.System.Diagnostics.Process.GetCurrentProcess().ProcessName
+            Return Global.System.IO.Path.GetFileNameWithoutExtension(entry.Location)
+        End Function
+    End Module
+End Namespace
