@@ -16,7 +16,7 @@ Partial Friend Class frmZoneFuncs7400
     ''' -1 means no type has been selected since Load, which makes the next type selection rebuild
     ''' the other two lists.
     ''' </summary>
-    Private m_iType As Short
+    Private m_iType As Short = -1
     Private m_SecurityLevels As Collection
 
     Public Sub New()

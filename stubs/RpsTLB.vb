@@ -5,5 +5,14 @@ Namespace NET_RpsTLB
     Public Interface ISecurity
         Property ViewLevel As Integer
         Property EditLevel As Integer
+        ''' <summary>The setting that the entry guards (its key in SecurityLevels).</summary>
+        Property PropertyName As String
     End Interface
+End Namespace
+
+Namespace NET_RpsTLB
+    ''' <summary>The host's database result codes.</summary>
+    Public Module DbErrors
+        Public Const DBERR_NOERROR As Integer = 0
+    End Module
 End Namespace

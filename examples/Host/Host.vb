@@ -16,6 +16,7 @@ Public Module Host
         Implements NET_RpsTLB.ISecurity
         Public Property ViewLevel As Integer Implements NET_RpsTLB.ISecurity.ViewLevel
         Public Property EditLevel As Integer Implements NET_RpsTLB.ISecurity.EditLevel
+        Public Property PropertyName As String Implements NET_RpsTLB.ISecurity.PropertyName
     End Class
 
     Function Main(ByVal args() As String) As Integer
@@ -53,7 +54,7 @@ Public Module Host
             Dim levels As New Collection
             For Each entry In text.Substring(4).Split(","c)
                 Dim parts = entry.Split("="c, "/"c)
-                levels.Add(New SecurityEntry With {.ViewLevel = CInt(parts(1)), .EditLevel = CInt(parts(2))}, parts(0))
+                levels.Add(New SecurityEntry With {.ViewLevel = CInt(parts(1)), .EditLevel = CInt(parts(2)), .PropertyName = parts(0)}, parts(0))
             Next
             Return levels
         ElseIf text.StartsWith("[") AndAlso text.EndsWith("]") Then

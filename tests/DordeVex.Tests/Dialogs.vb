@@ -14,39 +14,48 @@ Module Dialogs
 
     ''' <summary>Creates the class as the host does and calls Display late-bound; once the dialog of
     ''' type TForm is open, drive(form) runs on it. A message box is closed and its text kept in
-    ''' Messages; after 20 seconds every open form is closed. The arguments come back changed.</summary>
+    ''' Messages (by a second timer: a timer does not tick again while its own handler waits on a
+    ''' modal box); a failure in drive, or 20 seconds, closes every open form. The arguments come
+    ''' back changed.</summary>
     Function Display(Of TForm As Form)(ByVal progId As String, ByVal drive As Action(Of TForm), ByVal ParamArray args() As Object) As Integer
         InstallHostSettings()
         Messages.Clear()
         Dim driven = False
+        Dim failure As Exception = Nothing
         Dim deadline = Now.AddSeconds(20)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
+        Dim driver As New Timer With {.Interval = 50}
+        AddHandler driver.Tick,
             Sub()
-                For Each open In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
-                    If open.GetType().Name = "MessageBoxForm" Then
-                        Messages.Add(CStr(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)))
-                        open.Close()
-                        Exit Sub
-                    End If
-                Next
                 Dim dialog = Application.OpenForms.OfType(Of TForm)().FirstOrDefault(Function(f) f.Visible)
-                If dialog IsNot Nothing AndAlso Not driven Then
-                    driven = True
+                If dialog Is Nothing OrElse driven Then Exit Sub
+                driven = True
+                Try
                     drive(dialog)
-                ElseIf Now > deadline Then
-                    For Each open In Application.OpenForms.Cast(Of Form)().ToList()
-                        open.Close()
-                    Next
-                End If
+                Catch ex As Exception
+                    failure = ex
+                    deadline = Now
+                End Try
             End Sub
-        timer.Start()
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick,
+            Sub()
+                Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+                For Each box In open.Where(Function(f) f.GetType().Name = "MessageBoxForm")
+                    Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                    box.Close()
+                Next
+                If Now > deadline Then open.ForEach(Sub(f) f.Close())
+            End Sub
+        driver.Start()
+        closer.Start()
         Try
-            Return CInt(CompilerServices.NewLateBinding.LateCall(CreateObject(progId), Nothing, "Display", args, Nothing, Nothing,
-                                                              Enumerable.Repeat(True, args.Length).ToArray(), False))
+            Dim result = CInt(CompilerServices.NewLateBinding.LateCall(CreateObject(progId), Nothing, "Display", args, Nothing, Nothing,
+                                                                    Enumerable.Repeat(True, args.Length).ToArray(), False))
+            If failure IsNot Nothing Then Throw New Exception("driving the dialog failed", failure)
+            Return result
         Finally
-            timer.Stop()
-            timer.Dispose()
+            driver.Dispose()
+            closer.Dispose()
         End Try
     End Function
 End Module
