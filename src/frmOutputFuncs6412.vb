@@ -9,6 +9,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' </summary>
 Friend Class frmOutputFuncs6412
 	Inherits System.Windows.Forms.Form
+	Private Const vbKey0 As Short = 48
 
 	Private Shared m_vb6FormDefInstance As frmOutputFuncs6412
 	Private Shared m_InitializingDefInstance As Boolean

@@ -61,21 +61,18 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class LabelArray
         Inherits BaseControlArray(Of Label)
-        Public Event Click As EventHandler
 
         Public Sub New(ByVal Container As IContainer)
             MyBase.New(Container)
         End Sub
 
         Protected Overrides Sub HookEvents(ByVal o As Label)
-            AddHandler o.Click, Sub(sender, e) RaiseEvent Click(sender, e)
         End Sub
     End Class
 
     Public Class ComboBoxArray
         Inherits BaseControlArray(Of ComboBox)
         Public Event SelectedIndexChanged As EventHandler
-        Public Event Enter As EventHandler
 
         Public Sub New(ByVal Container As IContainer)
             MyBase.New(Container)
@@ -83,7 +80,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Protected Overrides Sub HookEvents(ByVal o As ComboBox)
             AddHandler o.SelectedIndexChanged, Sub(sender, e) RaiseEvent SelectedIndexChanged(sender, e)
-            AddHandler o.Enter, Sub(sender, e) RaiseEvent Enter(sender, e)
         End Sub
     End Class
 

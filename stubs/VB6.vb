@@ -32,6 +32,11 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return CType(Source, Array).Clone()
         End Function
 
+        ''' <summary>The text of a list's item, as the list shows it.</summary>
+        Public Function GetItemString(ByVal lst As ListControl, ByVal Index As Integer) As String
+            Return lst.GetItemText(CallByName(lst, "Items", CallType.Get)(Index))
+        End Function
+
         ''' <summary>The running program's file name without its extension (VB6 App.EXEName).</summary>
         Public Function GetEXEName() As String
             Dim entry = Global.System.Reflection.Assembly.GetEntryAssembly()
