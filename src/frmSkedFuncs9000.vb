@@ -80,9 +80,9 @@ Friend Class frmSkedFuncs9000
         Dim List2 As clsListItems
         Dim StepValue As Short
         Dim Description As String
-        Dim Parameter1Control_CheckedListBox As System.Windows.Forms.CheckedListBox
+        Dim Parameter1Control_CheckedListBox As System.Windows.Forms.ListBox
         Dim Parameter1Control_TextBox As System.Windows.Forms.TextBox
-        Dim Parameter2Control_CheckedListBox As System.Windows.Forms.CheckedListBox
+        Dim Parameter2Control_CheckedListBox As System.Windows.Forms.ListBox
         Dim Parameter2Control_TextBox As System.Windows.Forms.TextBox
         Dim Parameter1Visible As Boolean
         Dim Parameter2Visible As Boolean
@@ -1153,11 +1153,13 @@ ErrHandler:
                 If MasterList(CurrentFunction).Enabled_Renamed Then
                     If MasterList(CurrentFunction).Parameter1Visible Then
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter1. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                        MasterList(CurrentFunction).Parameter1Control_CheckedListBox = UserParameter1
+                        MasterList(CurrentFunction).Parameter1Control_TextBox.Visible = True
+                        MasterList(CurrentFunction).Parameter1Control_TextBox.Text = UserParameter1
                      End If
                     If MasterList(CurrentFunction).Parameter2Visible Then
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter2. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                        MasterList(CurrentFunction).Parameter2Control_CheckedListBox = UserParameter2
+                        MasterList(CurrentFunction).Parameter2Control_TextBox.Visible = True
+                        MasterList(CurrentFunction).Parameter2Control_TextBox.Text = UserParameter2
                      End If
                 End If
             Case 0
@@ -1166,7 +1168,7 @@ ErrHandler:
                     i = 0
                     For	Each objListItem In MasterList(CurrentFunction).List
                         MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items.Add(objListItem.Item)
-                        MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items(i) = objListItem.Value
+                        VB6.SetItemData(MasterList(CurrentFunction).Parameter1Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter1. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If objListItem.Value = UserParameter1 Then
                         End If
@@ -1178,7 +1180,7 @@ ErrHandler:
                     i = 0
                     For	Each objListItem In MasterList(CurrentFunction).List2
                         MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items.Add(objListItem.Item)
-                        MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items(i) = objListItem.Value
+                        VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter2. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If objListItem.Value = UserParameter2 Then
                         End If
@@ -1195,10 +1197,11 @@ ErrHandler:
                     ' byte. An incoming 160 (128 + 32) marks the 128 and 32 items.
                     For	Each objListItem In MasterList(CurrentFunction).List
                         MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items.Add(objListItem.Item)
-                        MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items(i) = objListItem.Value
+                        VB6.SetItemData(MasterList(CurrentFunction).Parameter1Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter1. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If (objListItem.Value And UserParameter1) = objListItem.Value Then
                             b = VB6.GetItemData(lstMSParam1, i)
+                            lstMSParam1.SetItemChecked(i, True)
                             MasterList(CurrentFunction).Parameter1 = MasterList(CurrentFunction).Parameter1 Or b
                         End If
                         i = i + 1
@@ -1209,10 +1212,11 @@ ErrHandler:
                     i = 0
                     For	Each objListItem In MasterList(CurrentFunction).List2
                         MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items.Add(objListItem.Item)
-                        MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items(i) = objListItem.Value
+                        VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter2. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If (objListItem.Value And UserParameter2) = objListItem.Value Then
                             b = VB6.GetItemData(lstMSParam2, i)
+                            lstMSParam2.SetItemChecked(i, True)
                             MasterList(CurrentFunction).Parameter2 = MasterList(CurrentFunction).Parameter2 Or b
                         End If
                         i = i + 1

@@ -33,9 +33,9 @@ Friend Class frmSkedFuncsB1
 		Dim List2 As clsListItems
 		Dim StepValue As Short
 		Dim Description As String
-		Dim Parameter1Control_CheckedListBox As CheckedListBox
+		Dim Parameter1Control_CheckedListBox As ListBox
 		Dim Parameter1Control_TextBox As TextBox
-		Dim Parameter2Control_CheckedListBox As CheckedListBox
+		Dim Parameter2Control_CheckedListBox As ListBox
 		Dim Parameter2Control_TextBox As TextBox
 		Dim Parameter1Visible As Boolean
 		Dim Parameter2Visible As Boolean
@@ -663,10 +663,12 @@ ErrorHandler:
 			Case 8 'range
 				If MasterList(CurrentFunction).Enabled_Renamed = True Then
 					If MasterList(CurrentFunction).Parameter1Visible = True Then
-						MasterList(CurrentFunction).Parameter1Control_CheckedListBox = UserParameter1
+						MasterList(CurrentFunction).Parameter1Control_TextBox.Visible = True
+						MasterList(CurrentFunction).Parameter1Control_TextBox.Text = UserParameter1
 					End If
 					If MasterList(CurrentFunction).Parameter2Visible Then
-						MasterList(CurrentFunction).Parameter2Control_CheckedListBox = UserParameter2
+						MasterList(CurrentFunction).Parameter2Control_TextBox.Visible = True
+						MasterList(CurrentFunction).Parameter2Control_TextBox.Text = UserParameter2
 					End If
 				End If
 				
@@ -676,7 +678,7 @@ ErrorHandler:
 					i = 0
 					For	Each vItem In MasterList(CurrentFunction).List
 						Call MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items.Add(vItem.Item)
-						MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items.Item(i) = vItem.Value
+						VB6.SetItemData(MasterList(CurrentFunction).Parameter1Control_CheckedListBox, i, vItem.Value)
 						If vItem.Value = UserParameter1 Then
 						End If
 						i = i + 1
@@ -688,7 +690,7 @@ ErrorHandler:
 					i = 0
 					For	Each vItem In MasterList(CurrentFunction).List2
 						Call MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items.Add(vItem.Item)
-						MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items.Item(i) = vItem.Value
+						VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, vItem.Value)
 						If vItem.Value = UserParameter2 Then
 						End If
 						i = i + 1
@@ -707,6 +709,7 @@ ErrorHandler:
 						' the same result, so selecting the function again does not change it.
 						If (vItem.Value And UserParameter1) = vItem.Value Then
 							mItem = CByte(VB6.GetItemData(lstMSParam1, i))
+							lstMSParam1.SetItemChecked(i, True)
 							MasterList(CurrentFunction).Parameter1 = MasterList(CurrentFunction).Parameter1 Or mItem
 						End If
 						i = i + 1
@@ -721,6 +724,7 @@ ErrorHandler:
 						VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, vItem.Value)
 						If (vItem.Value And UserParameter2) = vItem.Value Then
 							mItem = CByte(VB6.GetItemData(lstMSParam2, i))
+							lstMSParam2.SetItemChecked(i, True)
 							MasterList(CurrentFunction).Parameter2 = MasterList(CurrentFunction).Parameter2 Or mItem
 						End If
 						i = i + 1

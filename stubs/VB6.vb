@@ -32,6 +32,25 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return CType(Source, Array).Clone()
         End Function
 
+        Private ReadOnly ItemData As New Global.System.Runtime.CompilerServices.ConditionalWeakTable(Of ListControl, Dictionary(Of Integer, Integer))
+
+        ''' <summary>Keeps a number with a list's item (by its index), as VB6's ItemData did.</summary>
+        Public Sub SetItemData(ByVal lst As ListControl, ByVal Index As Integer, ByVal Data As Integer)
+            ItemData.GetOrCreateValue(lst)(Index) = Data
+        End Sub
+
+        ''' <summary>The number kept with a list's item; 0 when none was kept.</summary>
+        Public Function GetItemData(ByVal lst As ListControl, ByVal Index As Integer) As Integer
+            Dim data As Integer
+            ItemData.GetOrCreateValue(lst).TryGetValue(Index, data)
+            Return data
+        End Function
+
+        ''' <summary>VB6's Format: Visual Basic's own, which takes the same styles.</summary>
+        Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "") As String
+            Return Global.Microsoft.VisualBasic.Strings.Format(Expression, Style)
+        End Function
+
         ''' <summary>The text of a list's item, as the list shows it.</summary>
         Public Function GetItemString(ByVal lst As ListControl, ByVal Index As Integer) As String
             Return lst.GetItemText(CallByName(lst, "Items", CallType.Get)(Index))
