@@ -9,8 +9,8 @@ Namespace AxComCtl2
         Inherits Control
         Implements ISupportInitialize
 
-        Private ReadOnly UpButton As New Button With {.Text = "▲", .Dock = DockStyle.Top}
-        Private ReadOnly DownButton As New Button With {.Text = "▼", .Dock = DockStyle.Bottom}
+        Private ReadOnly UpButton As New ArrowButton With {.Text = "▲", .Dock = DockStyle.Top}
+        Private ReadOnly DownButton As New ArrowButton With {.Text = "▼", .Dock = DockStyle.Bottom}
         Private mValue As Integer
 
         Public Event Change As EventHandler
@@ -21,7 +21,16 @@ Namespace AxComCtl2
         Public Property Max As Integer = Short.MaxValue
         Public Property OcxState As AxHost.State
 
+        ''' <summary>An arrow takes no focus, as the control's did: the forms step the control that has it.</summary>
+        Private Class ArrowButton
+            Inherits Button
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+            End Sub
+        End Class
+
         Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
             Controls.Add(UpButton)
             Controls.Add(DownButton)
             AddHandler UpButton.Click, Sub() StepBy(1)

@@ -46,8 +46,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return data
         End Function
 
-        ''' <summary>VB6's Format: Visual Basic's own, which takes the same styles.</summary>
+        ''' <summary>VB6's Format: Visual Basic's own, which takes the same styles, except that VB6
+        ''' read text that holds a number as that number (Format(" 12", "00") is "12").</summary>
         Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "") As String
+            If TypeOf Expression Is String AndAlso IsNumeric(Expression) Then Expression = CDbl(Expression)
             Return Global.Microsoft.VisualBasic.Strings.Format(Expression, Style)
         End Function
 
