@@ -11,8 +11,17 @@ Namespace NET_RpsTLB
 End Namespace
 
 Namespace NET_RpsTLB
-    ''' <summary>The host's database result codes.</summary>
-    Public Module DbErrors
+    ''' <summary>The host's named constants. DBERR_NOERROR, OK_CLICKED and CANCEL_CLICKED take the
+    ''' values that the forms compare them with (0 for success, status 1 for OK, 2 for Cancel).
+    ''' The type library's numbers for the sensor settings are not here: the stand-in numbers them
+    ''' 1 to 4, and the host example passes these numbers.</summary>
+    Public Module Constants
         Public Const DBERR_NOERROR As Integer = 0
+        Public Const OK_CLICKED As Short = 1
+        Public Const CANCEL_CLICKED As Short = 2
+        Public Const dsSENSITIVITY As Short = 1
+        Public Const dsMOTIONSENSITIVITY As Short = 2
+        Public Const dsINERTIA As Short = 3
+        Public Const cmbMotion As Short = 4
     End Module
 End Namespace

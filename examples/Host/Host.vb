@@ -4,6 +4,7 @@
 '
 '   Host.exe ProgId [argument ...]
 '     12                 a whole number
+'     true, false        a Boolean
 '     text  or  "12"     text (quotes keep digits as text)
 '     [1,2,abc]          a list, for an array argument
 '     sec:AuthorityLevel=5/5,Function=3/7
@@ -63,6 +64,8 @@ Public Module Host
             Return inner.Split(","c).Select(Function(item) Parse(item)).ToArray()
         ElseIf Integer.TryParse(text, number) Then
             Return number
+        ElseIf text = "true" OrElse text = "false" Then
+            Return text = "true"
         ElseIf text.Length >= 2 AndAlso text.StartsWith("""") AndAlso text.EndsWith("""") Then
             Return text.Substring(1, text.Length - 2)
         End If
