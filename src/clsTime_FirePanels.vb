@@ -10,4 +10,21 @@ Option Explicit On
 #End Region
 #Region "'Class Declarations'"
 #End Region
+
+    ''' <summary>
+    ''' Opens frmTime on iTime (minutes since midnight), as every other class opens its form; its
+    ''' result comes back, or the number of an error raised.
+    ''' </summary>
+    Public Function Display(ByRef iTime As Short, ByRef res As Object) As Integer
+        On Error GoTo L1
+        Dim Dialog As New frmTime
+        Display = Dialog.Display(iTime, res)
+L0:
+        On Error Resume Next
+        Dialog = Nothing
+        Exit Function
+L1:
+        Display = Err.Number
+        Resume L0
+    End Function
 End Class

@@ -72,5 +72,43 @@ Friend Class frmCustDisplayStringList
         ' ignored. Example: 1920 wide, form 600 gives X 660.
         Me.SetBounds(CInt(Support.TwipsToPixelsX((Support.PixelsToTwipsX(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width) - Support.PixelsToTwipsX(Me.Width)) / 2)), CInt(Support.TwipsToPixelsY((Support.PixelsToTwipsY(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height) - Support.PixelsToTwipsY(Me.Height)) / 2)), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
 	End Sub
+
+    ''' <summary>
+    ''' Shows string list Index with res, the position of its value in List1 (0 DISABLED, 1 to 47
+    ''' the half hours from 00:30, 48 MIDNIGHT), selected. Returns 0 on OK with res set to the
+    ''' chosen position, 1 on Cancel with res as it was, or the error number.
+    ''' </summary>
+    Public Function Display(ByRef Index As Short, ByRef res As Object) As Integer
+        On Error GoTo ErrHandler
+        Display = 1
+        Me.Text = Me.Text & " " & Index
+        List1.SelectedIndex = CShort(res)
+        Me.ShowDialog()
+        If m_iStatus = 1 Then
+            res = m_vValue
+            Display = 0
+        End If
+ExitHandler:
+        On Error Resume Next
+        Me.Close()
+        Exit Function
+ErrHandler:
+        Display = Err.Number
+        Resume ExitHandler
+    End Function
+
+    ''' <summary>
+    ''' The chosen value is shown in txtValue and kept for Display.
+    ''' </summary>
+    Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        m_vValue = List1.SelectedIndex
+        txtValue.Text = List1.Text
+    End Sub
+
+    Private Sub VBLM_SetProperties()
+        On Error Resume Next
+        cmdCancel.Text = GetMultiString(119)
+        cmdOK.Text = GetMultiString(101)
+    End Sub
 	
 End Class

@@ -1,6 +1,7 @@
 ' Stand-in for the host's dbObj.clsDList (its "dynamic list" of databases): DgetDLIST reads which
 ' database holds a table from the list file at LocalDListPath (else NetWorkDListPath), one table a
-' line as "Table=DBTYPE|DBDRV|DBDIR|DBNAME"; DOPEN opens that database through the DAO stand-in.
+' line as "Table=DBTYPE|DBDRV|DBDIR|DBNAME"; DOPEN opens that database through the DAO stand-in,
+' and the ...DsWise calls open and change its rows, returning 0 or the error number.
 Namespace dbObj
     Public Class clsDList
         Public NetWorkDListPath As String = ""
@@ -44,6 +45,40 @@ Namespace dbObj
             Dim code = DgetDLIST(TableName, Options)
             If code <> 0 Then Return code
             dbTemp = New DAO.DBEngine().OpenDatabase(DBDIR & DBNAME)
+            Return 0
+Failed:
+            Return Err.Number
+        End Function
+
+        ''' <summary>Opens the rows that Sql selects from Table into Rs.</summary>
+        Public Function CreateDynaWise(ByVal Db As Object, ByRef Rs As Object, ByVal Sql As String, ByVal Retries As Short,
+                                       ByVal Table As String, ByVal Options As Short) As Integer
+            On Error GoTo Failed
+            Rs = CType(Db, DAO.Database).OpenRecordset(Sql, Table)
+            Return 0
+Failed:
+            Return Err.Number
+        End Function
+
+        Public Function AddNewDsWise(ByVal Rs As Object, ByVal Retries As Short, ByVal Text As String) As Integer
+            Return Run(Sub() Rs.AddNew())
+        End Function
+
+        Public Function EditDsWise(ByVal Rs As Object, ByVal Retries As Short, ByVal Text As String) As Integer
+            Return Run(Sub() Rs.Edit())
+        End Function
+
+        Public Function UpdateDsWise(ByVal Rs As Object, ByVal Retries As Short, ByVal Text As String) As Integer
+            Return Run(Sub() Rs.Update())
+        End Function
+
+        Public Function DeleteDsWise(ByVal Rs As Object, ByVal Retries As Short, ByVal Text As String) As Integer
+            Return Run(Sub() Rs.Delete())
+        End Function
+
+        Private Shared Function Run(ByVal action As Action) As Integer
+            On Error GoTo Failed
+            action()
             Return 0
 Failed:
             Return Err.Number

@@ -50,6 +50,12 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         ''' read text that holds a number as that number (Format(" 12", "00") is "12").</summary>
         Public Function Format(ByVal Expression As Object, Optional ByVal Style As String = "") As String
             If TypeOf Expression Is String AndAlso IsNumeric(Expression) Then Expression = CDbl(Expression)
+            ' Text that holds a time is read as one, and VB6's time styles are kept: "hh" is the
+            ' hour of 24 and "nn" the minutes.
+            If TypeOf Expression Is String AndAlso IsDate(Expression) Then
+                Expression = CDate(Expression)
+                Style = Style.Replace("hh", "HH").Replace("nn", "mm")
+            End If
             Return Global.Microsoft.VisualBasic.Strings.Format(Expression, Style)
         End Function
 

@@ -40,11 +40,24 @@ Public Module Host
         Return 0
     End Function
 
-    ''' <summary>The registry values that modRegistry reads, as the host's installation holds them.</summary>
+    ''' <summary>What the host's installation holds: the registry values that modRegistry reads, and
+    ''' the panel-notes database (HostData beside this program, made from PanelNotes.sql) with the
+    ''' list file that tells where it is.</summary>
     Sub WriteInstallationSettings()
+        Dim data = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HostData")
+        Dim dList = IO.Path.Combine(data, "dlist.txt")
+        IO.Directory.CreateDirectory(data)
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(data, "notes.db"))
+            connection.Open()
+            Dim schema = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PanelNotes.sql"))
+            Using command As New Mono.Data.Sqlite.SqliteCommand(schema, connection)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+        IO.File.WriteAllText(dList, "PanelNotes=ACCESS|C|" & data & "/|notes.db" & vbLf)
         Using setup = Registry.LocalMachine.CreateSubKey("Software\Ixdalin\RPS\Setup")
             If setup.GetValue("WarningLevel") Is Nothing Then setup.SetValue("WarningLevel", "0")
-            If setup.GetValue("DListLocal") Is Nothing Then setup.SetValue("DListLocal", "")
+            setup.SetValue("DListLocal", dList)
             If setup.GetValue("DListNetwork") Is Nothing Then setup.SetValue("DListNetwork", "")
         End Using
     End Sub
