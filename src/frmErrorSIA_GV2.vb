@@ -1,6 +1,10 @@
 Imports Microsoft.VisualBasic.Compatibility
 
 Friend Class frmErrorSIA_GV2
+	' VB6's key codes, which the key check compares typed characters with.
+	Private Const vbKeyBack As Short = 8
+	Private Const vbKeyReturn As Short = 13
+	Private Const vbKeyEscape As Short = 27
 #Region "Windows Form Designer generated code "
 	Public Sub New()
 		MyBase.New()
@@ -50,7 +54,7 @@ Friend Class frmErrorSIA_GV2
 	''' Entries 1 to 13 are indexed by SIA item number, and entry 0 is never filled. The Select Case
 	''' blocks in Display and GetItemNofromRowNo must map onto the same numbers.
 	''' </summary>
-	Private clsErrorDetails(13) As clsErrorMessageGV2
+	Private clsErrorDetails() As clsErrorMessageGV2 = Enumerable.Range(0, 14).Select(Function(i) New clsErrorMessageGV2).ToArray()
 	Private gPrevVal As Object
 	Private Enum eColID
 		colNAME = 0

@@ -1,12 +1,20 @@
-' Stand-in for the host's type library (NET_RpsTLB): the interfaces and named constants that
+' Stand-in for the host's type library (RpsTLB, and NET_RpsTLB as its .NET interop names it): the interfaces and named constants that
 ' DordeVex's files use. The host hands in the objects that implement them.
-Namespace NET_RpsTLB
+Namespace RpsTLB
     ''' <summary>One security entry: the levels needed to view and to edit a setting.</summary>
     Public Interface ISecurity
         Property ViewLevel As Integer
         Property EditLevel As Integer
         ''' <summary>The setting that the entry guards (its key in SecurityLevels).</summary>
         Property PropertyName As String
+    End Interface
+End Namespace
+
+Namespace NET_RpsTLB
+    ''' <summary>The same entry as the .NET interop of the type library names it, so that every
+    ''' entry the host hands in is both.</summary>
+    Public Interface ISecurity
+        Inherits RpsTLB.ISecurity
     End Interface
 End Namespace
 
