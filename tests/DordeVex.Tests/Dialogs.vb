@@ -12,6 +12,11 @@ Module Dialogs
         Host.Host.WriteInstallationSettings()
     End Sub
 
+    ''' <summary>The SecurityLevels collection as the host builds it from "key=view/edit" entries.</summary>
+    Function Levels(ParamArray entries() As String) As Collection
+        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
+    End Function
+
     ''' <summary>Creates the class as the host does and calls Display late-bound; once the dialog of
     ''' type TForm is open, drive(form) runs on it. A message box is closed and its text kept in
     ''' Messages (by a second timer: a timer does not tick again while its own handler waits on a

@@ -1,10 +1,6 @@
 Imports DordeVex
 
 Public Class GridTests
-    Private Shared Function Levels(ParamArray entries() As String) As Collection
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
-    End Function
-
     ''' <summary>Edits a cell as a user does: selecting it starts the edit where the form allows it
     ''' (else EditCell is asked for), then the text is typed and Enter pressed.</summary>
     Private Shared Sub EditCell(grid As AxVSFlex8U.AxVSFlexGrid, row As Integer, col As Integer, text As String)

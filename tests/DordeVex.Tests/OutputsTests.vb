@@ -1,10 +1,6 @@
 Imports DordeVex
 
 Public Class OutputTests
-    Private Shared Function Levels(ParamArray entries() As String) As Collection
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
-    End Function
-
     <Fact>
     Sub OctalRelaysSkipFunctionTenOfTypeOne()
         Dim shown As Integer

@@ -1,10 +1,6 @@
 Imports DordeVex
 
 Public Class PanelTests
-    Private Shared Function Levels(ParamArray entries() As String) As Collection
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
-    End Function
-
     <Fact>
     Sub PanelGMTTakesTwelveHoursWithNoMinutesAndRefusesMore()
         Dim args() As Object = {CShort(5), CShort(30), CShort(0), CShort(1), Levels("AuthorityLevel=5/5")}

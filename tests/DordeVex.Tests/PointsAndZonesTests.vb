@@ -110,10 +110,6 @@ Public Class PointTests
 End Class
 
 Public Class ZoneTests
-    Private Shared Function Levels(ParamArray entries() As String) As Collection
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
-    End Function
-
     <Fact>
     Sub ZoneFunctions7400HandsBackTypeOptionAndTroubleOn()
         Dim options As Integer

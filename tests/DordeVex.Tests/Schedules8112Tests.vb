@@ -3,15 +3,14 @@ Imports DordeVex
 Public Class Schedule8112Tests
     ''' <summary>The days' entries are keyed by texts 1537 to 1543, which the stand-in's string
     ''' table lacks, so they are keyed as it shows them.</summary>
-    Private Shared Function Levels(ParamArray extra() As String) As Collection
-        Dim days = Enumerable.Range(1537, 7).Select(Function(i) "[" & i & "]=1/1")
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", {"AuthorityLevel=5/5"}.Concat(days).Concat(extra))), Collection)
+    Private Shared Function DayLevels() As Collection
+        Return Levels({"AuthorityLevel=5/5"}.Concat(Enumerable.Range(1537, 7).Select(Function(i) "[" & i & "]=1/1")).ToArray())
     End Function
 
     <Fact>
     Sub Schedule8112AHandsBackTimeDaysAndFunction()
         Dim sundayChecked As Boolean
-        Dim args() As Object = {17, 2, "08:30", 0, 5, "011", Levels()}
+        Dim args() As Object = {17, 2, "08:30", 0, 5, "011", DayLevels()}
         Assert.Equal(0, Display(Of frmSkedFuncs8112)("clsSkedFunc_8112A_NET.clsSkedFunc_8112A",
             Sub(f)
                 sundayChecked = f.chkDOW(0).Checked
@@ -32,7 +31,7 @@ Public Class Schedule8112Tests
 
     <Fact>
     Sub Schedule8112G2RefusesADateScheduleWithoutAFunction()
-        Dim args() As Object = {3, 1, "23:59", 1, "12/25", "", Levels()}
+        Dim args() As Object = {3, 1, "23:59", 1, "12/25", "", DayLevels()}
         Assert.Equal(0, Display(Of frmSkedFuncs8112)("clsSkedFunc_8112G2_NET.clsSkedFunc_8112G2",
             Sub(f)
                 Assert.Equal(12, f.cmbMonth.SelectedIndex)

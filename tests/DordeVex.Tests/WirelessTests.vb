@@ -1,10 +1,6 @@
 Imports DordeVex
 
 Public Class WirelessTests
-    Private Shared Function Levels(ParamArray entries() As String) As Collection
-        Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
-    End Function
-
     Private Shared Function Free(count As Integer, ParamArray freeOnes() As Integer) As Object()
         Return Enumerable.Range(0, count).Select(Function(i) CObj(freeOnes.Contains(i))).ToArray()
     End Function
