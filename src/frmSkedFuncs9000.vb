@@ -1171,6 +1171,7 @@ ErrHandler:
                         VB6.SetItemData(MasterList(CurrentFunction).Parameter1Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter1. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If objListItem.Value = UserParameter1 Then
+                            MasterList(CurrentFunction).Parameter1Control_CheckedListBox.SelectedIndex = i
                         End If
                         i = i + 1
                     Next objListItem
@@ -1183,6 +1184,7 @@ ErrHandler:
                         VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, objListItem.Value)
                         'UPGRADE_WARNING: Couldn't resolve default property of object UserParameter2. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         If objListItem.Value = UserParameter2 Then
+                            MasterList(CurrentFunction).Parameter2Control_CheckedListBox.SelectedIndex = i
                         End If
                         i = i + 1
                     Next objListItem

@@ -680,6 +680,7 @@ ErrorHandler:
 						Call MasterList(CurrentFunction).Parameter1Control_CheckedListBox.Items.Add(vItem.Item)
 						VB6.SetItemData(MasterList(CurrentFunction).Parameter1Control_CheckedListBox, i, vItem.Value)
 						If vItem.Value = UserParameter1 Then
+							MasterList(CurrentFunction).Parameter1Control_CheckedListBox.SelectedIndex = i
 						End If
 						i = i + 1
 					Next vItem
@@ -692,6 +693,7 @@ ErrorHandler:
 						Call MasterList(CurrentFunction).Parameter2Control_CheckedListBox.Items.Add(vItem.Item)
 						VB6.SetItemData(MasterList(CurrentFunction).Parameter2Control_CheckedListBox, i, vItem.Value)
 						If vItem.Value = UserParameter2 Then
+							MasterList(CurrentFunction).Parameter2Control_CheckedListBox.SelectedIndex = i
 						End If
 						i = i + 1
 					Next vItem

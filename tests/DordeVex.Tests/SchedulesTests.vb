@@ -47,6 +47,29 @@ Public Class ScheduleTests
         Assert.Equal({9, 1, 0}, {CInt(args(0)), CInt(args(1)), CInt(args(2))})
     End Sub
 
+    ''' <summary>A list function's incoming bytes are selected at open and come back after an
+    ''' untouched OK; changing one list changes its byte alone.</summary>
+    <Fact>
+    Sub ScheduleFunctionListsKeepTheIncomingBytes()
+        Dim args() As Object = {11, 3, 131}
+        Assert.Equal(0, Display(Of frmSkedFuncs9000)("clsSkedFunc_9412_NET.clsSkedFunc_9412",
+            Sub(f)
+                f.lstParameter1.SelectedIndex = 3
+                f.cmdOk.PerformClick()
+            End Sub, args))
+        Assert.Equal({11, 4, 131}, {CInt(args(0)), CInt(args(1)), CInt(args(2))})
+
+        Dim selected As Integer
+        args = {9, 1, 1}
+        Assert.Equal(0, Display(Of frmSkedFuncsB1)("clsSkedFunc_9112B1_NET.clsSkedFunc_9112B1",
+            Sub(f)
+                selected = f.lstParameter1.SelectedIndex
+                f.cmdOK.PerformClick()
+            End Sub, args))
+        Assert.NotEqual(-1, selected)
+        Assert.Equal({9, 1, 1}, {CInt(args(0)), CInt(args(1)), CInt(args(2))})
+    End Sub
+
     <Fact>
     Sub ScheduleFunctionBitsKeepTheIncomingBitsAndCancelKeepsTheBytes()
         Dim items As Integer
