@@ -59,6 +59,7 @@ Friend Class frmOctalRelays7400
 	''' </summary>
 	Public Function Display(ByRef vName As Object, ByRef vType As Object, ByRef vOption As Object, ByRef vData As Object, ByRef SecurityLevels As Object) As Object
 		On Error GoTo ErrorHandler
+		VBLM_SetProperties()
 		
 		' Must be set before any selection below, because the change handlers read
 		' m_SecurityLevels.
@@ -481,7 +482,6 @@ ErrorHandler:
 	
 	Private Sub frmOctalRelays7400_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		On Error Resume Next
-		VBLM_SetProperties()
 		' Centres the form on the primary screen. Only X and Y are applied.
 		Me.SetBounds(VB6.TwipsToPixelsX((VB6.PixelsToTwipsX(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width) - VB6.PixelsToTwipsX(Me.Width)) / 2), VB6.TwipsToPixelsY((VB6.PixelsToTwipsY(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height) - VB6.PixelsToTwipsY(Me.Height)) / 2), 0, 0, System.Windows.Forms.BoundsSpecified.X Or System.Windows.Forms.BoundsSpecified.Y)
 	End Sub

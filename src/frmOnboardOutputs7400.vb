@@ -59,6 +59,7 @@ Friend Class frmOnboardOutputs7400
 	''' </summary>
 	Public Function Display(ByRef vName As Object, ByRef vType As Object, ByRef vOption As Object, ByRef SecurityLevels As Object) As Integer
 		On Error GoTo L4
+		VBLM_SetProperties()
 		
 		m_SecurityLevels = SecurityLevels
 		' Caller types 13 and 14 are shifted down one to match the combo positions. 13 is tested
@@ -351,7 +352,6 @@ L4:
 		
 		On Error Resume Next
 		
-		VBLM_SetProperties()
 		
 		' Centres the form on the primary screen. Width and height of 0 are ignored because only X
 		' and Y are specified.

@@ -65,6 +65,7 @@ Friend Class frmOutputFuncs6412
     ''' </summary>
     Public Function Display(ByRef vName As Object, ByRef vCode As Object, ByVal PanelType As modPanelTypes.ePanelType) As Integer
         On Error GoTo DoErr
+        Call VBLM_SetProperties()
 
         ' Keeps the TextChanged handlers from calling DigitChanged while the list is filled and
         ' preselected.
@@ -590,7 +591,6 @@ DoErr:
 	End Sub
 	Private Sub frmOutputFuncs6412_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		On Error Resume Next
-		Call VBLM_SetProperties()
 		
 		' StartPosition is Manual, so this centres the dialog on the primary screen. Width and
 		' height are passed as 0 but ignored, because only X and Y are specified.

@@ -18,6 +18,7 @@ Friend Class frmOutputFuncs7400
 	Public Function Display(ByRef vName As Object, ByRef vType As Object, ByRef vOption As Object, ByRef vFirstZone As Object, ByRef vSecondZone As Object, ByRef SecurityLevels As Object) As Integer
 		
 		On Error GoTo LocalError
+		VBLM_SetProperties()
 		
 		m_SecurityLevels = SecurityLevels
 		
@@ -463,7 +464,6 @@ LocalError:
 		
 		On Error Resume Next
 
-		VBLM_SetProperties()
 		Me.SetBounds( _
 			CInt(Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX((Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(Screen.PrimaryScreen.Bounds.Width) - Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(Me.Width)) / 2)), _
 			CInt(Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsY((Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsY(Screen.PrimaryScreen.Bounds.Height) - Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsY(Me.Height)) / 2)), _

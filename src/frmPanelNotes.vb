@@ -57,6 +57,7 @@ Friend Class frmPanelNotes
         '   sNote:       Returns the by reference string.
 		'*****************************************************************
         On Error GoTo MsgBox_Renamed
+        VBLM_SetProperties()
         Display = 1
 
         Dim Rs As DAO.Recordset
@@ -270,7 +271,6 @@ MsgBox_Renamed:
     End Sub
 
     Private Sub frmPanelNotes_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        VBLM_SetProperties()
         '***********************************************
         'Handles form load
         '***********************************************

@@ -64,6 +64,7 @@ Friend Class frmPhoneOptions6412
     ''' </summary>
     Public Function Display(ByRef vTrouble As Object, ByRef vOn As Object, ByRef vOff As Object, ByRef SecurityLevels As Object, ByVal PanelType As ePanelType) As Integer
         On Error GoTo Proc_Err
+        VBLM_SetProperties()
         Dim scTemp As ISecurity
         Dim lTemp As Short
 
@@ -198,10 +199,6 @@ Proc_Err:
 
     Private Sub frmPhoneOptions6412_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-
-        ' Load runs on the first ShowDialog, after Display has set the panel wording. This resets
-        ' Text only, so the Tags keep their panel-specific values.
-        VBLM_SetProperties()
 
         ' Centers on the primary screen and keeps the size. For example, a 1920-pixel screen and a
         ' 480-pixel form give X = 720.

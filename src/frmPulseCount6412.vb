@@ -121,6 +121,7 @@ ErrorHandler:
 	Public Function Display(ByRef vName As Object, ByRef vInterval1 As Object, ByRef vInterval2 As Object, ByRef vPulseCount As Object, ByRef vPulseCountTime As Object, ByRef SecurityLevels As Object, ByRef PanelType As modPanelTypes.ePanelType) As Integer
 		
 		On Error GoTo ErrorHandler
+		VBLM_SetProperties()
 		
 		Dim iPulseCount As Short
 		Dim iPulseCountTime As Short
@@ -249,7 +250,6 @@ ErrorHandler:
 		
 		On Error Resume Next
 		
-		VBLM_SetProperties()
 		
 		' Centres the form on the primary screen. BoundsSpecified limits the change to X and Y, so
 		' the zero width and height are ignored.

@@ -47,6 +47,7 @@ Friend Class frmRelayParams2000
 
     Public Function Display(ByRef RelayNo As Object, ByRef FunctionNo As Object, ByRef FunctionCode As Object, ByRef ParameterCode As Object, ByRef SecurityLevels As Object, ByRef PanelType As modPanelTypes.ePanelType) As Integer
         On Error GoTo Err_Renamed
+        VBLM_SetProperties()
 
         'UPGRADE_WARNING: Couldn't resolve default property of object SecurityLevels. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         m_SecurityLevels = SecurityLevels
@@ -351,7 +352,6 @@ Err_Renamed:
 		
 		On Error Resume Next
 		
-		VBLM_SetProperties()
 		
 		' Centres the form on the primary screen and moves only X and Y. Example: a 300-pixel-wide
 		' form on a 1024-pixel screen gets X = 362.

@@ -36,6 +36,7 @@ Friend Class frmSkedFuncs8112
 		
 		'+++++ VB/Rparams Conv +++++
 		On Error GoTo ERROR_mDisplay
+		VBLM_SetProperties()
 		'----- VB/Rparams Conv -----
 		'copy collection (we do this so VB object variable scope issues do not effect us
 		'we know VB will give us a pointer)
@@ -1555,7 +1556,6 @@ ERROR_LOADDAYLIST:
 		
 		On Error Resume Next
 		
-		VBLM_SetProperties()
 		
 		' This centers the form on the primary screen with X = (screen width - form width) / 2,
 		' computed in twips and converted back.

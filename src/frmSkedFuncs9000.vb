@@ -948,6 +948,7 @@ ErrHandler:
         Dim SelectedFunction As Short
 
         On Error GoTo ErrHandler
+        Call VBLM_SetProperties()
 
         ' This must be set before InitLists, because every panel branch in InitLists reads
         ' mPanelType.
@@ -1088,7 +1089,6 @@ ErrHandler:
     End Sub
     Private Sub frmSkedFuncs9000_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        Call VBLM_SetProperties()
         On Error Resume Next
         ' Centre the form on the primary screen: X = (screen width − form width) / 2, so 1920 and
         ' 440 give 740. Only X and Y are applied, so the 0 width and height are ignored.
@@ -1386,7 +1386,7 @@ ErrHandler:
     End Sub
     Private Sub VBLM_SetProperties()
 
-        'This sub is called in the form load, it sets all the fields filled
+        'This sub is called from Display, it sets all the fields filled
         'from the vbl string table with their values based on the language
         'selected in DataSmart.
 
@@ -1399,9 +1399,6 @@ ErrHandler:
         cmdCancel.Text = GetMultiString(119)    'Cancel
         cmdOk.Text = GetMultiString(101)    'Ok
 
-        ' Load runs inside ShowDialog, after Display has already selected the first row. These
-        ' texts therefore replace the labels that selection just set, until the user picks another
-        ' row.
         Label1.Item(2).Text = GetMultiString(1613)   'Parameter 2
         Label1.Item(1).Text = GetMultiString(1614)   'Parameter 1
         Label1.Item(0).Text = GetMultiString(1615)   'Function

@@ -491,6 +491,7 @@ ErrorHandler:
 	''' </summary>
 	Public Function Display(ByRef Byte1 As Object, ByRef Byte2 As Object, ByRef Byte3 As Object, ByRef PanelType As modPanelTypes.ePanelType) As Integer
 		On Error GoTo ErrorHandler
+		Call VBLM_SetProperties()
 		Dim i As Short
 		Dim j As Integer
 		
@@ -599,8 +600,6 @@ ErrorHandler:
 	End Sub
 	
 	Private Sub frmSkedFuncsB1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Called before On Error Resume Next. Any error inside it is absorbed by its own handler.
-		Call VBLM_SetProperties()
 		On Error Resume Next
 		' Centres the dialog on the primary screen. Only X and Y are applied, so the designed size
 		' is kept.

@@ -55,6 +55,7 @@ Friend Class frmVerifyPasscodes
 		m_iTotalNoOfUsers = iTotalNoOfUsers
         m_bThroughComm = bThroughComm
         m_bThroughSIA = bThroughSIA
+        Call VBLM_SetProperties()
 		' InitTypes must follow the assignments above, since it reads m_iTotalNoOfUsers,
 		' m_passcodeLen and m_vResult.
 		Call InitTypes(vpresent)
@@ -236,7 +237,6 @@ PROC_ERR:
 	
 	Private Sub frmVerifyPasscodes_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		Call VBLM_SetProperties()
 		
 		On Error Resume Next
         ' Centres the form on the primary screen. For example, a 1920 pixel wide screen and a 680
@@ -255,8 +255,7 @@ PROC_ERR:
         cmdOK.Text = GetMultiString(101) 'OK
         cmdCancel.Text = GetMultiString(119) 'cancel
         optSave.Text = GetMultiString(10718) ''vbLM_CORRECTEDPASSCODES
-        ' m_bThroughComm is set in Display before ShowDialog raises Load, so the right text is
-        ' chosen here.
+        ' Display sets m_bThroughComm before it calls this, so the right text is chosen here.
         If m_bThroughComm = 1 Then
             optPlZeroSsave.Text = GetMultiString(10731) ''vbLM_DISABLEPASSCODE
         Else

@@ -13,10 +13,10 @@ Partial Friend Class frmZoneFuncs7400
     ''' </summary>
     Private m_iStatus As Short
     ''' <summary>
-    ''' -1 means no type has been selected since Load, which makes the next type selection rebuild
-    ''' the other two lists.
+    ''' -1 means no type has been selected since Display began, which makes the next type selection
+    ''' rebuild the other two lists.
     ''' </summary>
-    Private m_iType As Short = -1
+    Private m_iType As Short
     Private m_SecurityLevels As Collection
 
     Public Sub New()
@@ -137,6 +137,9 @@ Partial Friend Class frmZoneFuncs7400
     ''' </summary>
     Public Function Display(ByRef vName As Object, ByRef vType As Object, ByRef vOption As Object, ByRef vTroubleOn As Object, ByRef SecurityLevels As Object) As Integer
         On Error GoTo L6
+        VBLM_SetProperties()
+        ' Set before the type is selected below, so that selection fills the dependent lists.
+        m_iType = -1
         Dim retval As NET_RpsTLB.ISecurity
         Dim Index As Short
 
@@ -214,7 +217,7 @@ L6:
     Private Sub cmbType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbType.SelectedIndexChanged
         On Error Resume Next
 
-        ' The option and trouble lists are rebuilt only on the first selection after Load or when
+        ' The option and trouble lists are rebuilt only on the first selection in Display or when
         ' the type is cleared. Later type changes keep their contents.
         If cmbType.SelectedIndex = -1 Or m_iType = -1 Then
             InitOptions()
@@ -242,11 +245,8 @@ L6:
     End Sub
 
     Private Sub frmZoneFuncs7400_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        VBLM_SetProperties()
 
         On Error Resume Next
-        ' Set at Load so the first type selection after showing fills the dependent lists.
-        m_iType = -1
 
         'UPGRADE_WARNING: PixelsToTwipsX has a new behavior.
         'UPGRADE_WARNING: PixelsToTwipsY has a new behavior.

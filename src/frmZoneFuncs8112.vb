@@ -59,6 +59,7 @@ Friend Class frmZoneFuncs8112
     Public Function Display(ByRef sZone As Object, ByRef sCode As Object) As Integer
         'Displays the form and returns an OK or Cancel response
         On Error Resume Next
+        VBLM_SetProperties()
         ' String 1750 holds a ZONE placeholder that is replaced with sZone.
         Dim tmpString As String = modGeneral.GetMultiString(1750)
         tmpString = modGeneral.ReplaceVariable(tmpString, "ZONE", CStr(sZone))
@@ -275,8 +276,6 @@ Friend Class frmZoneFuncs8112
 	End Sub
 	
 	Private Sub frmZoneFuncs8112_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' The translated texts replace the designer defaults before the form is first shown.
-		VBLM_SetProperties()
         'Center the form in the screen in design mode
         On Error Resume Next
 

@@ -49,4 +49,20 @@ Public Class GridTests
         Assert.Equal(1, CInt(args(2)))
         Assert.Equal({"1234", "5678", "2222"}, CType(args(0), Object()).Take(3).Select(Function(v) CStr(v)))
     End Sub
+
+    ''' <summary>The codes entered but not verified are listed at open: what Display fills, the
+    ''' form's own set-up must not clear.</summary>
+    <Fact>
+    Sub PasscodesListTheUnverifiedOnesAtOpen()
+        Dim matches As String() = Nothing
+        Dim present = Enumerable.Repeat(CObj(""), 250).ToArray()
+        present(1) = "1111"
+        Dim args() As Object = {Enumerable.Repeat(CObj(""), 250).ToArray(), present, CShort(0), CShort(4), CShort(3), CShort(0), CShort(0), Levels("AuthorityLevel=5/5")}
+        Display(Of frmVerifyPasscodes)("clspasscodeLen_NET.clspasscodeLen",
+            Sub(f)
+                matches = f.lstMatch.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray()
+                f.Close()
+            End Sub, args)
+        Assert.Contains("1   : 1111", matches)
+    End Sub
 End Class
