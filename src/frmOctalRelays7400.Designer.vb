@@ -161,6 +161,9 @@ Partial Class frmOctalRelays7400
 		udFunction.Location = New System.Drawing.Point(212, 40)
 		udFunction.TabIndex = 7
 		udFunction.Name = "udFunction"
+		udFunction.Min = 1
+		udFunction.Max = 255
+		udFunction.BuddyControl = txtFunction
 		txtFunction.AutoSize = False
 		txtFunction.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
 		txtFunction.Size = New System.Drawing.Size(45, 21)

@@ -300,8 +300,10 @@ ErrorHandler:
 	
 	Private Sub SetOtherType()
 		On Error Resume Next
-		lblFunction.Visible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Output Follows").ViewLevel
-		cmbFunction.Visible = lblFunction.Visible
+		Dim bVisible As Boolean = True
+		bVisible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Output Follows").ViewLevel
+		lblFunction.Visible = bVisible
+		cmbFunction.Visible = bVisible
 		lblFunction.Enabled = m_SecurityLevels.Item("AuthorityLevel").EditLevel >= m_SecurityLevels.Item("Output Follows").EditLevel
 		cmbFunction.Enabled = lblFunction.Enabled
 		txtFollowZone.Visible = False
@@ -313,10 +315,12 @@ ErrorHandler:
 	
 	Private Sub SetFunctionType()
 		On Error Resume Next
-		lblFunction.Visible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Function").ViewLevel
-		txtFunction.Visible = lblFunction.Visible
-		udFunction.Visible = lblFunction.Visible
-		chkDisabled.Visible = lblFunction.Visible
+		Dim bVisible As Boolean = True
+		bVisible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Function").ViewLevel
+		lblFunction.Visible = bVisible
+		txtFunction.Visible = bVisible
+		udFunction.Visible = bVisible
+		chkDisabled.Visible = bVisible
 		lblFunction.Enabled = m_SecurityLevels.Item("AuthorityLevel").EditLevel >= m_SecurityLevels.Item("Function").EditLevel
 		txtFunction.Enabled = lblFunction.Enabled
 		udFunction.Enabled = lblFunction.Enabled
@@ -328,8 +332,10 @@ ErrorHandler:
 	
 	Private Sub SetZoneType()
 		On Error Resume Next
-		lblFunction.Visible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Follows Zone").ViewLevel
-		txtFollowZone.Visible = lblFunction.Visible
+		Dim bVisible As Boolean = True
+		bVisible = m_SecurityLevels.Item("AuthorityLevel").ViewLevel >= m_SecurityLevels.Item("Follows Zone").ViewLevel
+		lblFunction.Visible = bVisible
+		txtFollowZone.Visible = bVisible
 		lblFunction.Enabled = m_SecurityLevels.Item("AuthorityLevel").EditLevel >= m_SecurityLevels.Item("Follows Zone").EditLevel
 		txtFollowZone.Enabled = lblFunction.Enabled
 		txtFunction.Visible = False

@@ -264,7 +264,7 @@ L4:
 		' moves to option 3 so the returned value stays visible.
 		With optOption(4)
 			.Visible = (cmbType.SelectedIndex = 10)
-			If Not .Visible And .Checked = True Then
+			If cmbType.SelectedIndex <> 10 And .Checked = True Then
 				'UPGRADE_WARNING: Couldn't resolve default property of object optOption(3). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 				optOption(3).Checked = True
 			End If

@@ -57,6 +57,7 @@ Friend Class frmOutputFuncs7400
 		Dim oSecurity As NET_RpsTLB.ISecurity
 		Dim sCaption As String
 		Dim iCtr As Short
+		Dim bFirstZoneHidden, bSecondZoneHidden As Boolean
 		
 		For iCtr = 1 To m_SecurityLevels.Count
 			oSecurity = m_SecurityLevels.Item(iCtr)
@@ -73,9 +74,11 @@ Friend Class frmOutputFuncs7400
 					Case "Follows Zone 1"
 						lblFirstZone.Visible = False
 						txtFirstZone.Visible = False
+						bFirstZoneHidden = True
 					Case "Follows Zone 2"
 						lblSecondZone.Visible = False
 						txtSecondZone.Visible = False
+						bSecondZoneHidden = True
 				End Select
 			End If
 			If m_SecurityLevels("AuthorityLevel").EditLevel < oSecurity.EditLevel Then
@@ -96,7 +99,7 @@ Friend Class frmOutputFuncs7400
 			End If
 		Next 
 		' The zone frame is hidden or disabled only when both zone fields are.
-		If Not lblFirstZone.Visible And Not lblSecondZone.Visible Then fraZones.Visible = False
+		If bFirstZoneHidden And bSecondZoneHidden Then fraZones.Visible = False
 		If Not lblFirstZone.Enabled And Not lblSecondZone.Enabled Then fraZones.Enabled = False
 		
 		sCaption = GetMultiString(1192)

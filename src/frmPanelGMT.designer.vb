@@ -181,11 +181,15 @@ Partial Class frmPanelGMT
 		Me.udHrsfromGMT.Location = New System.Drawing.Point(240, 16)
 		Me.udHrsfromGMT.TabIndex = 6
 		Me.udHrsfromGMT.Name = "udHrsfromGMT"
+		Me.udHrsfromGMT.Max = 12
+		Me.udHrsfromGMT.BuddyControl = Me.txthrsfromGMT
 		Me.udMinfromGMT.OcxState = CType(resources.GetObject("udMinfromGMT.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.udMinfromGMT.Size = New System.Drawing.Size(16, 19)
 		Me.udMinfromGMT.Location = New System.Drawing.Point(240, 40)
 		Me.udMinfromGMT.TabIndex = 7
 		Me.udMinfromGMT.Name = "udMinfromGMT"
+		Me.udMinfromGMT.Max = 59
+		Me.udMinfromGMT.BuddyControl = Me.txtminfromGMT
 		Me.Label5.Text = "Panel Time differs from GMT by:"
 		Me.Label5.Size = New System.Drawing.Size(159, 19)
 		Me.Label5.Location = New System.Drawing.Point(40, 24)

@@ -2,31 +2,36 @@ Imports DordeVex
 
 Public Class OutputTests
     <Fact>
-    Sub OctalRelaysSkipFunctionTenOfTypeOne()
+    Sub OctalRelaysShowAndSkipFunctionTenOfTypeOne()
         Dim shown As Integer
+        Dim listShown As Boolean
         Dim args() As Object = {"Relay 1", 1, 0, "0B", Levels("AuthorityLevel=5/5", "Output Follows=1/1")}
         Assert.Equal(0, Display(Of frmOctalRelays7400)("clsOctalRelays7400_NET.clsOctalRelays7400",
             Sub(f)
+                listShown = f.cmbFunction.Visible
                 shown = f.cmbFunction.SelectedIndex
                 f.cmbFunction.SelectedIndex = 12
                 f.cmdOK.PerformClick()
             End Sub, args))
+        Assert.True(listShown)
         Assert.Equal(10, shown)
         Assert.Equal("0D", args(3))
     End Sub
 
     <Fact>
-    Sub OctalRelaysHandBackTheTypedFunctionAndLockWhatAStricterEntryGuards()
+    Sub OctalRelaysStepTheFunctionWithItsArrowsAndLockWhatAStricterEntryGuards()
         Dim typeVisible As Boolean = True
         Dim args() As Object = {"Relay 2", 3, 1, "05", Levels("AuthorityLevel=5/5", "Function=1/1", "Type=6/1")}
         Assert.Equal(0, Display(Of frmOctalRelays7400)("clsOctalRelays7400_NET.clsOctalRelays7400",
             Sub(f)
                 typeVisible = f.cmbType.Visible
-                f.txtFunction.Text = "18"
+                f.udFunction.StepBy(1)
+                f.udFunction.StepBy(1)
+                Assert.Equal("7", f.txtFunction.Text)
                 f.cmdOK.PerformClick()
             End Sub, args))
         Assert.False(typeVisible)
-        Assert.Equal("12", args(3))
+        Assert.Equal("07", args(3))
         Assert.Equal(3, CInt(args(1)))
     End Sub
 
@@ -52,6 +57,7 @@ Public Class OutputTests
         Assert.Equal(0, Display(Of frmOutputFuncs7400)("clsOutputFunctions7400_NET.clsOutputFunctions7400",
             Sub(f)
                 Assert.Equal(12, f.cmbType.SelectedIndex)
+                Assert.True(f.txtSecondZone.Visible)
                 Assert.Equal("20", f.txtSecondZone.Text)
                 f.txtSecondZone.Text = "300"
                 f.cmdOK.PerformClick()

@@ -16,6 +16,25 @@ Public Class PanelTests
     End Sub
 
     <Fact>
+    Sub PanelGMTArrowsStepTheBoxesWithinTheirRange()
+        Dim shown As String = Nothing
+        Dim args() As Object = {CShort(5), CShort(58), CShort(0), CShort(0), Levels("AuthorityLevel=5/5")}
+        Assert.Equal(0, Display(Of frmPanelGMT)("clsPanelGMT_NET.clsPanelGMT",
+            Sub(f)
+                f.udMinfromGMT.StepBy(1)
+                f.udMinfromGMT.StepBy(1)
+                shown = f.txtminfromGMT.Text
+                For i = 1 To 8
+                    f.udHrsfromGMT.StepBy(1)
+                Next
+                shown &= " " & f.txthrsfromGMT.Text & ":" & f.txtminfromGMT.Text
+                f.cmdOK.PerformClick()
+            End Sub, args))
+        Assert.Equal("59 12:0", shown)
+        Assert.Equal({12, 0}, {CInt(args(0)), CInt(args(1))})
+    End Sub
+
+    <Fact>
     Sub PanelNotesSaveASystemNoteAndReadItBackReplaceAndDeleteIt()
         Dim panel = "{" & System.Guid.NewGuid().ToString() & "}"
         Dim shown As String = Nothing
