@@ -35,7 +35,6 @@ Partial Class frmErrorSIA_GV2
         '
         Me.btnCancel.BackColor = System.Drawing.SystemColors.Control
         Me.btnCancel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCancel.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnCancel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.btnCancel.Location = New System.Drawing.Point(688, 392)
@@ -135,6 +134,9 @@ Partial Class frmErrorSIA_GV2
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.CancelButton = Me.btnCancel
+        ' Setting CancelButton gives the button DialogResult Cancel, which would close the form
+        ' even when btnCancel_Click keeps it open.
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.None
         Me.ClientSize = New System.Drawing.Size(787, 424)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)

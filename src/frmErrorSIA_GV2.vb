@@ -80,7 +80,7 @@ Friend Class frmErrorSIA_GV2
 
 	Private Sub Initialize_Value()
 		btnAcceptChanges.Text = GetMultiString(10680)
-		DefInstance.Text = GetMultiString(10681)
+		Me.Text = GetMultiString(10681)
 		grpErrorDetails.Text = GetMultiString(10682)
 		lblUserWarning.Text = GetMultiString(10683)
 		OptIgnore.Text = GetMultiString(10684)
@@ -325,11 +325,11 @@ eh:
 				Case 53
 					iSIAItemNo = 7
 					iItemNo = 0
-				Case 65
+				Case 63
 					iSIAItemNo = 8
 					iItemNo = (vItemValArray(0)(dStart) - 63) / 100 + 1
 					vItemValArray(1)(dStart) = GetMultiString(10707)
-				Case 66
+				Case 64
 					iSIAItemNo = 9
 					iItemNo = (vItemValArray(0)(dStart) - 64) / 100 + 1
 					vItemValArray(1)(dStart) = GetMultiString(10707)

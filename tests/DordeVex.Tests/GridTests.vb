@@ -30,6 +30,31 @@ Public Class GridTests
     End Sub
 
     <Fact>
+    Sub ErrorMessagesStayOpenWhenTheCancelPromptIsAnsweredNo()
+        Dim args() As Object = {New Object() {29}, New Object() {10}, Levels("AuthorityLevel=5/5"), CShort(51), False}
+        Assert.Equal(2, Display(Of frmErrorSIA_GV2)("clsErrorMessageGV2_NET.clsErrorMessageGV2",
+            Sub(f)
+                f.btnCancel.PerformClick()
+                f.OptAccept.Checked = True
+                f.BeginInvoke(Sub() f.btnAcceptChanges.PerformClick())
+            End Sub, args))
+    End Sub
+
+    <Fact>
+    Sub ErrorMessagesShowAndHandBackItemsSixtyThreeAndSixtyFour()
+        Dim names As String() = Nothing
+        Dim args() As Object = {New Object() {163, 264}, New Object() {0, 0}, Levels("AuthorityLevel=5/5"), CShort(51), False}
+        Assert.Equal(2, Display(Of frmErrorSIA_GV2)("clsErrorMessageGV2_NET.clsErrorMessageGV2",
+            Sub(f)
+                names = {f.VSFlexGrid.TextMatrix(1, 0), f.VSFlexGrid.TextMatrix(2, 0)}
+                f.OptAccept.Checked = True
+                f.btnAcceptChanges.PerformClick()
+            End Sub, args))
+        Assert.DoesNotContain("", names)
+        Assert.Equal({"1", "1"}, CType(args(1), Object()).Select(Function(v) CStr(v)))
+    End Sub
+
+    <Fact>
     Sub PasscodesRefuseAWrongLengthAndHandBackTheEditedOnes()
         Dim users As Integer
         Dim codes = Enumerable.Repeat(CObj(""), 250).ToArray()
