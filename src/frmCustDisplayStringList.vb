@@ -85,7 +85,7 @@ Friend Class frmCustDisplayStringList
         List1.SelectedIndex = CShort(res)
         Me.ShowDialog()
         If m_iStatus = 1 Then
-            res = m_vValue
+            res = List1.SelectedIndex
             Display = 0
         End If
 ExitHandler:
@@ -98,10 +98,9 @@ ErrHandler:
     End Function
 
     ''' <summary>
-    ''' The chosen value is shown in txtValue and kept for Display.
+    ''' The chosen value is shown in txtValue.
     ''' </summary>
     Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        m_vValue = List1.SelectedIndex
         txtValue.Text = List1.Text
     End Sub
 

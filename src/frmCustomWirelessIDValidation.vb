@@ -78,7 +78,7 @@ Friend Class frmCustomWirelessIDValidation
             cmbDevicetype.SelectedIndex = vDevicetype - 4
         ElseIf vDevicetype < 20 Then    '12 m_SelectedIndex+7 m_SelectedIndex' + 5
             cmbDevicetype.SelectedIndex = vDevicetype - 5
-        ElseIf vDevicetype < 31 Then    '20 m_SelectedIndex+4 m_SelectedIndex' + 6
+        ElseIf vDevicetype < 32 Then    '20 m_SelectedIndex+4 m_SelectedIndex' + 6
             cmbDevicetype.SelectedIndex = vDevicetype - 6
         End If
 

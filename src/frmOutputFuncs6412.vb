@@ -361,7 +361,7 @@ DoErr:
 
             ' The highest index the list holds is m_iDigit1Max * 16 + m_iDigit2Max, for example 8
             ' * 16 + 14 = 142. A larger stored code leaves nothing selected.
-            If (OutputFunc = "") Or (Val(OutputFunc) > (m_iDigit1Max * 16) + m_iDigit2Max) Then
+            If (CStr(OutputFunc) = "") Or (Val(OutputFunc) > (m_iDigit1Max * 16) + m_iDigit2Max) Then
                 .SelectedIndex = -1
             Else
                 .SelectedIndex = CInt(Val(OutputFunc))

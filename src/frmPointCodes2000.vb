@@ -317,6 +317,8 @@ Friend Class frmPointCodes2000
 		For i = 1 To m_iTopDigit
 			cmbDigit.Item(CInt(i)).SelectedIndex = CInt(Val("&H" & Mid(CStr(sCode), CInt(i), 1)))
 		Next i
+		' Digit 5 is a letter, its list running A to P from the first item.
+		If m_iTopDigit = 5 Then cmbDigit.Item(5).SelectedIndex = InStr("ABCDEFGHIJKLMNOP", UCase(Mid(CStr(sCode), 5, 1))) - 1
 		
 		Call ShowDialog()
 		

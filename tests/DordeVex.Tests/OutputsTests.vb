@@ -68,6 +68,14 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Sub OutputFunctions6412OpenOnACodeGivenAsANumber()
+        Dim args() As Object = {"Output 3", 35, CInt(ePanelType.pnl6412)}
+        Assert.Equal(0, Display(Of frmOutputFuncs6412)("clsOutputFunctions_6412_NET.clsOutputFunctions_6412",
+            Sub(f) f.cmdOK.PerformClick(), args))
+        Assert.Equal(35, CInt(args(1)))
+    End Sub
+
+    <Fact>
     Sub OutputFunctions6412HandBackTheCodeOfTheTypedDigits()
         Dim okAtFirst As Boolean = True
         Dim args() As Object = {"Output 3", "", CInt(ePanelType.pnl6412)}

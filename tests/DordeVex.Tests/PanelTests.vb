@@ -145,6 +145,11 @@ Public Class PanelTests
             End Sub, args))
         Assert.Equal("01:00", shown.Trim())
         Assert.Equal(48, CInt(args(1)))
+
+        args = {CShort(3), -1}
+        Assert.Equal(0, Display(Of frmCustDisplayStringList)("clsLstTime_9412_NET.clsLstTime_9412",
+            Sub(f) f.cmdOK.PerformClick(), args))
+        Assert.Equal(-1, args(1))
     End Sub
 
     <Fact>

@@ -82,6 +82,14 @@ Public Class PointTests
     End Sub
 
     <Fact>
+    Sub PointCodes2212KeepTheLetterOfDigitFive()
+        Dim args() As Object = {"17", "2350A"}
+        Assert.Equal(0, Display(Of frmPointCodes2000)("clsPointCodes_2212_NET.clsPointCodes_2212",
+            Sub(f) f.cmdOK.PerformClick(), args))
+        Assert.Equal("2350A", args(1))
+    End Sub
+
+    <Fact>
     Sub PointCodes2212ChecksTheDigitsByType()
         Dim args() As Object = {"12", "10000"}
         Assert.Equal(0, Display(Of frmPointCodes2000)("clsPointCodes_2212_NET.clsPointCodes_2212",

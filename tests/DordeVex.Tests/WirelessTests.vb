@@ -23,6 +23,14 @@ Public Class WirelessTests
     End Sub
 
     <Fact>
+    Sub CustomWirelessIDValidationKeepsDeviceTypeThirtyOne()
+        Dim args() As Object = {31, 1, 0, Free(4, 0, 1, 2, 3), 0}
+        Assert.Equal(0, Display(Of frmCustomWirelessIDValidation)("clsCustomWirelessIDValidation_NET.clsCustomWirelessIDValidation",
+            Sub(f) f.cmdOK.PerformClick(), args))
+        Assert.Equal(31, CInt(args(0)))
+    End Sub
+
+    <Fact>
     Sub WirelessDeviceTypeHandsBackTheChosenType()
         Dim args() As Object = {CShort(0), 0, Free(4), 0}
         Assert.Equal(0, Display(Of frmWirelessDevicetypeEz300)("clsWirelessDeviceEZ300_NET.clsCircuitStyle",
