@@ -191,6 +191,7 @@ ErrHandler:
 			'UPGRADE_WARNING: Couldn't resolve default property of object Stream(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 			iDisplayValueSelection = Stream(1)
 			For	J As Short = 2 To I
+				pCopyPnt = Nothing
 				'UPGRADE_WARNING: Couldn't resolve default property of object Stream(J)(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 				pCopyPnt = Add(Stream(J)(1))
 				' Get the value for this key.
@@ -198,6 +199,7 @@ ErrHandler:
 			Next J
 		Else
 			For	J As Short = 1 To I
+				pCopyPnt = Nothing
 				'UPGRADE_WARNING: Couldn't resolve default property of object Stream(J)(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 				pCopyPnt = Add(Stream(J)(1))
 				' Get the value for this key.
