@@ -22,6 +22,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 	Public Function DeSerialize(ByRef Stream As Object) As Integer
 		On Error Resume Next
 
+		Key = Stream(1)
 		Min = Stream(2)
 		Max = Stream(3)
 		Color = Stream(4)
