@@ -82,6 +82,7 @@ Friend Class frmAlarmInput
         cmbAlarmInput.SelectedIndex = CShort(res)
 
 
+        m_iStatus = 0
         ShowDialog()
         ' Only the OK button sets status 1; on any other status res is left unchanged and the
         ' result is 1.
