@@ -46,6 +46,7 @@ Public Class frmCircuitStyle
             cmbCircuitStyle.SelectedIndex = CShort(res) - 1
         End If
 
+        m_iStatus = 0
         Me.ShowDialog()
         ' Row 0 returns code 0 and row 1 returns code 2, so a code of 1 comes back as 0 after Ok.
         If m_iStatus = 1 Then
