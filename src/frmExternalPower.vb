@@ -44,6 +44,7 @@ Public Class frmExternalPower
         ' Must follow InitTypes, because the list is empty until then. A res outside -1 to 1 makes
         ' this assignment fail, and Display then returns that error number.
         cmbExternalInput.SelectedIndex = CShort(res)
+        m_iStatus = 0
         Me.ShowDialog()
 
         ' Only the OK button sets 1. Cancel sets 2, and any other close also returns 1.
