@@ -91,7 +91,7 @@ Friend Class frmOctalRelays7400
 		If (index <> - 1) Then
 			Select Case index
 				
-				Case ModLoad2Main.CustomFonts.red, ModLoad2Main.CustomFonts.green, ModLoad2Main.CustomFonts.blue, ModLoad2Main.CustomFonts.black, ModLoad2Main.CustomFonts.gray, ModLoad2Main.CustomFonts.white, ModLoad2Main.CustomFonts.red_blink, ModLoad2Main.CustomFonts.green_blink, ModLoad2Main.CustomFonts.blue_blink, ModLoad2Main.CustomFonts.cyan_blink, ModLoad2Main.CustomFonts.yellow_blink, ModLoad2Main.CustomFonts.magenta_blink
+				Case ModLoad2Main.CustomFonts.red, ModLoad2Main.CustomFonts.green, ModLoad2Main.CustomFonts.blue, ModLoad2Main.CustomFonts.cyan, ModLoad2Main.CustomFonts.yellow, ModLoad2Main.CustomFonts.magenta, ModLoad2Main.CustomFonts.black, ModLoad2Main.CustomFonts.gray, ModLoad2Main.CustomFonts.white, ModLoad2Main.CustomFonts.red_blink, ModLoad2Main.CustomFonts.green_blink, ModLoad2Main.CustomFonts.blue_blink, ModLoad2Main.CustomFonts.cyan_blink, ModLoad2Main.CustomFonts.yellow_blink, ModLoad2Main.CustomFonts.magenta_blink
 					UpdateFunction()
 					
 				Case Else
