@@ -114,6 +114,7 @@ Friend Class frmOctalRelays7400
 			Case 4
 				cmbFunction.SelectedIndex = 0
 				txtFollowZone.Text = vData
+				m_sZone = txtFollowZone.Text
 				' The zone text is loaded before this check runs, so the loaded value skips the
 				' 248 limit in txtFollowZone_TextChanged.
 				chkDisabled.CheckState = System.Windows.Forms.CheckState.Checked
@@ -126,6 +127,7 @@ Friend Class frmOctalRelays7400
 					txtFollowZone.Enabled = False
 				End If
 		End Select
+		m_bAllowUpdate = True
 		Dim vLevel As ISecurity
 		Dim sCaption As String
         ' The collection is 1-based. Only the "Type" and "Options" entries are acted on here; the
@@ -351,7 +353,7 @@ ErrorHandler:
 			Dim vUnlocked As System.Drawing.Color = System.Drawing.Color.White
 			On Error Resume Next
 			' Blocks txtFollowZone_TextChanged while the text changes. m_bAllowUpdate starts
-			' False, so zone edits are checked only after this property has run once.
+			' False, so zone edits are checked only after this property or Display turns it on.
 			m_bAllowUpdate = False
 			With txt
 				If Value = True Then
