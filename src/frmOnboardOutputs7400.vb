@@ -64,20 +64,21 @@ Friend Class frmOnboardOutputs7400
 		m_SecurityLevels = SecurityLevels
 		' Caller types 13 and 14 are shifted down one to match the combo positions. 13 is tested
 		' before 14 so that 14 becomes 13 and is not shifted a second time to 12.
-		If vType = 13 Then
+		Dim vTypeIn As Object = vType
+		If vTypeIn = 13 Then
 			'UPGRADE_WARNING: Couldn't resolve default property of object vType. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-			vType = 12
+			vTypeIn = 12
 		End If
-		If vType = 14 Then
+		If vTypeIn = 14 Then
 			'UPGRADE_WARNING: Couldn't resolve default property of object vType. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-			vType = 13
+			vTypeIn = 13
 		End If
 		' Items must be inserted before SelectedIndex is set. A value outside 0 to 13 raises an
 		' error and goes to L4.
 		InitTypes()
 		' Setting the index raises SelectedIndexChanged, which runs InitOptions and relabels the
 		' options. For index 13, it also checks option 0.
-		cmbType.SelectedIndex = CShort(vType)
+		cmbType.SelectedIndex = CShort(vTypeIn)
 		' Runs after the combo so the caller's option overrides any check that InitOptions made.
 		optOption(vOption).Checked = True
 		
