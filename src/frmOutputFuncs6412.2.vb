@@ -88,7 +88,7 @@ Friend Class frmOutputFuncs6412
         m_iStatus = vbCancel
 
     End Sub
-    Private Sub frmOutputFuncs6412_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmOutputFuncs6412_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Cancel As Boolean = eventArgs.Cancel
         Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         '-- Save form position
