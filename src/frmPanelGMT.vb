@@ -47,7 +47,7 @@ Friend Class frmPanelGMT
 				udHrsfromGMT.Enabled = False
 				udMinfromGMT.Enabled = False
 				chkPanelTime.Enabled = False
-				chkPanelDayLightSaving.Visible = False
+				chkPanelDayLightSaving.Enabled = False
 			End If
 		Next i
 		' ShowDialog returns when OK or Cancel hides the form. Closing it any other way leaves
