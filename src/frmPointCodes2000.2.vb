@@ -104,7 +104,7 @@ cmbDigit_Change_Error:
 		Dim II As Integer
 		
 		' Each SelectedIndex set below raises SelectedIndexChanged again for the combo it changes.
-		If sSelID(index) = "PN" Then
+		If cmbDigit(index).SelectedIndex >= 0 AndAlso colIDs(index)(cmbDigit(index).SelectedIndex) = "PN" Then
 			For II = index + 1 To m_iTopDigit
 				
 				If index > 1 Then
@@ -164,7 +164,7 @@ cmbDigit_Change_Error:
 		
 		For II = 1 To m_iTopDigit
 			
-			If sSelID(II) <> colIDs(II)(cmbDigit(II).SelectedIndex) Then
+			If cmbDigit(II).SelectedIndex >= 0 AndAlso sSelID(II) <> colIDs(II)(cmbDigit(II).SelectedIndex) Then
 				sSelID(II) = colIDs(II)(cmbDigit(II).SelectedIndex)
 			End If
 		Next II
