@@ -68,6 +68,7 @@ Friend Class frmPointtypesEZ300
 			Me.cmbPointtype.SelectedIndex = iOption - 1
 		End If
 		
+		m_iStatus = 0
 		Me.ShowDialog()
 		
         If m_iStatus = 1 Then
