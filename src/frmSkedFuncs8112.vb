@@ -680,8 +680,8 @@ ERROR_mDisplay:
 			Next cCntr
 			
 			For cCntr = 254 To 265 Step 2
-				.Items.Add(CStr(cCntr) & "  " & modGeneral.ReplaceVariable(sString, "COMBO", CStr((cCntr - 238) \ 2 + 91)))
-				.Items.Add(CStr(cCntr + 1) & "  " & modGeneral.ReplaceVariable(sRelayOffString, "COMBO", CStr((cCntr - 238) \ 2 + 91)))
+				.Items.Add(CStr(cCntr) & "  " & modGeneral.ReplaceVariable(sString, "COMBO", CStr((cCntr - 254) \ 2 + 91)))
+				.Items.Add(CStr(cCntr + 1) & "  " & modGeneral.ReplaceVariable(sRelayOffString, "COMBO", CStr((cCntr - 254) \ 2 + 91)))
 			Next cCntr
 			
 			sString = modGeneral.GetMultiString(1590)
