@@ -82,6 +82,7 @@ Friend Class frmTime
         txtMinute.Text = VB.Right(tmpstr, 2)
         ' This blocks until OK or Cancel calls Hide, which ends the modal loop. Esc reaches
         ' cmdCancel through CancelButton.
+        m_iStatus = 0
         ShowDialog()
         If m_iStatus = cStatusOK Then
             res = TimeInMinutes
@@ -118,7 +119,7 @@ ErrorHandler:
         ' 59 = 1439, fits in a Short.
         TimeInMinutes = Val(txtHour.Text) * 60 + Val(txtMinute.Text)
 
-        If Val(txtHour.Text) Mod 1 = 0 And Val(txtMinute.Text) Mod 1 = 0 Then
+        If Val(txtHour.Text) Mod 1 = 0 And Val(txtMinute.Text) Mod 1 = 0 And Val(txtHour.Text) >= 0 And Val(txtHour.Text) <= 23 And Val(txtMinute.Text) >= 0 And Val(txtMinute.Text) <= 59 Then
 
             m_iStatus = 1
 
@@ -279,7 +280,7 @@ EventExitSub:
         ' it ends as "00".
         txtHour.Text = VB6.Format(txtHour.Text, "00")
         tmpint = Val(txtHour.Text) * 60 + Val(txtMinute.Text)
-        If tmpint Mod 1 <> 0 Then
+        If Val(txtHour.Text) < 0 Or Val(txtHour.Text) > 23 Or Val(txtHour.Text) Mod 1 <> 0 Then
             txtHour.Text = LastGoodHour
         End If
 ExitHandler:
@@ -379,7 +380,7 @@ EventExitSub:
         End If
         txtMinute.Text = VB6.Format(txtMinute.Text, "00")
         tmpint = Val(txtHour.Text) * 60 + Val(txtMinute.Text)
-        If tmpint Mod 1 <> 0 Then
+        If Val(txtMinute.Text) < 0 Or Val(txtMinute.Text) > 59 Or Val(txtMinute.Text) Mod 1 <> 0 Then
             txtMinute.Text = LastGoodMinute
         End If
 ExitHandler:
