@@ -40,8 +40,8 @@ Friend Class frmTransceiverConfiguration
 		lReturn = InitApplicationVariables()
         If lReturn Then Err.Raise(lReturn)
 
-		' The lists must be filled before any SelectedIndex is set. Items are appended, so each
-		' call on the same instance adds another set.
+		' The lists must be filled before any SelectedIndex is set. Existing items are cleared
+		' first, so each call on the same instance leaves one set.
 		Call InitTypes()
 
         'maps the res as in context help (1-3 (motion), 4-15 (inertia))
@@ -85,6 +85,7 @@ Friend Class frmTransceiverConfiguration
                 fraMotionSensor.Visible = False
         End Select
 
+        m_iStatus = CANCEL_CLICKED
         Me.ShowDialog()
 
         If m_iStatus = 1 Then
@@ -129,10 +130,12 @@ ErrHandler:
 	''' </summary>
 	Public Sub InitTypes()
         With cmbMotionSensor
+            .Items.Clear()
             .Items.Add(GetMultiString(10643))
             .Items.Add(GetMultiString(10644))
         End With
         With cmbInertiaSensor
+            .Items.Clear()
             .Items.Add(GetMultiString(10645))
             .Items.Add(GetMultiString(10646))
             .Items.Add(GetMultiString(10647))
