@@ -409,10 +409,10 @@ Err:
                 If vFreeInputs(i) = True Then
                     sMsg = GetMultiString(10598 + i)
                     .Items.Insert(lCount, sMsg)
-                    ' The slot keeps the zero-based input number, not the list position. For
+                    ' The slot keeps the one-based input number, not the list position. For
                     ' example, with free inputs 2 and 5, the list shows two entries and the array
-                    ' holds {2, 5, 0}.
-                    m_MappedInputIndex(lCount) = i
+                    ' holds {3, 6, 0}.
+                    m_MappedInputIndex(lCount) = i + 1
                     lCount = lCount + 1
                 End If
             Next i
