@@ -97,7 +97,8 @@ Friend Class frmWirelessDevicetypeEz300
         ReDim m_MappedOutputIndex(iFreeOutputs)
 		
         InitMappedOutput(vfreeOutputs)
-
+        m_iMappedOutput = 0
+        m_iStatus = vbCancel
         Me.ShowDialog()
 
         If m_iStatus = vbOK Then
