@@ -89,7 +89,7 @@ ErrorHandler:
 		On Error Resume Next
 		With cmbType1
 			.Items.Insert(0, "Low")
-			.Items.Insert(4, "High")
+			.Items.Add("High")
 		End With
 	End Sub
 
