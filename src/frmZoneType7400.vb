@@ -107,7 +107,7 @@ PROC_ERR:
 		' 9 to 128 ignore the wireless setting.
 		If iDSRF = 0 Or ((iZoneNum >= 9) And (iZoneNum < 129)) Then
 			cmbZoneType.SelectedIndex = iZoneType
-		ElseIf iZoneType = 5 Then 
+		ElseIf iZoneType = 5 And iZoneNum >= 137 Then 
 			cmbZoneType.SelectedIndex = iZoneType - 4
 		Else
 			cmbZoneType.SelectedIndex = 0
