@@ -143,6 +143,7 @@ Routine_Error:
                If Not mvarDbs Is Nothing Then
                   Msg = GetMultiString(1082)
                   Msg = ReplaceVariable(Msg, "DB_PATH", DBpATH)
+                  mvarDbs.Close()
                   Err.Raise(3049)
                End If
             End If
