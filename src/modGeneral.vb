@@ -82,11 +82,13 @@ ExitHandler:
 		
 ErrHandler: 
 		'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		gErrObj.Add(Err.Number, , , , Today, TimeOfDay, , mcMODULE_NAME, "GetMultiString()", , , , , gWarningLevel)
-		'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		gErrObj.AddlText = ""
-		'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj.LogError(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		gErrObj.LogError()
+		If Not gErrObj Is Nothing Then
+			gErrObj.Add(Err.Number, , , , Today, TimeOfDay, , mcMODULE_NAME, "GetMultiString()", , , , , gWarningLevel)
+			'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
+			gErrObj.AddlText = ""
+			'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj.LogError(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
+			gErrObj.LogError()
+		End If
 		Resume ExitHandler
 	End Function
 	
