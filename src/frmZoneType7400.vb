@@ -74,7 +74,7 @@ PROC_ERR:
 			arrZoneTypes = New Object() {GetMultiString(10540)}
 			arrZoneValues = New Object() {0}
 		ElseIf (iZoneNum >= 9) And (iZoneNum < 129) Then 
-			arrZoneTypes = New Object() {GetMultiString(10540), GetMultiString(10542), GetMultiString(10543), GetMultiString(10544), GetMultiString(10545)}
+			arrZoneTypes = New Object() {GetMultiString(10540), GetMultiString(10542), GetMultiString(10543), GetMultiString(10544), GetMultiString(10545), GetMultiString(10548)}
 			arrZoneValues = New Object() {0, 1, 2, 3, 4, 5}
 		ElseIf (iZoneNum >= 129) And (iZoneNum < 137) Then 
 			If iDSRF <> 0 Then
