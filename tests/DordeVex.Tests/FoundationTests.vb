@@ -19,6 +19,13 @@ Public Class DataClassTests
         Assert.Equal(CShort(2), copy("B").Value)
         Assert.Null(copy("missing"))
         Assert.Throws(Of ArgumentException)(Sub() items.Add("a"))
+
+        ' A key the list already holds is skipped, and the item read before it keeps its data.
+        Dim into As New clsListItems
+        into.Add("B", "Old")
+        into.DeSerialize(items.Serialize())
+        Assert.Equal("Alpha", into("A").Item)
+        Assert.Equal("Old", into("B").Item)
     End Sub
 
     <Fact>
@@ -31,6 +38,7 @@ Public Class DataClassTests
         Dim stream = ranges.Serialize()
         Dim back As New clsRange
         back.DeSerialize(stream(2))
+        Assert.Equal("2", back.Key)
         Assert.Equal(129, back.Min)
         Assert.Equal(247, back.Max)
         Assert.Null((New clsRanges).Serialize())

@@ -49,6 +49,31 @@ Public Class OutputTests
         Assert.Equal(13, shown)
         Assert.Equal(13, CInt(args(1)))
         Assert.Equal(2, CInt(args(2)))
+
+        ' Cancel hands the type back as it came, not shifted to its list position.
+        Assert.Equal(1, Display(Of frmOnboardOutputs7400)("clsOnboardOutputs7400_NET.clsOnboardOutputs7400",
+            Sub(f) f.cmdCancel.PerformClick(), args))
+        Assert.Equal(13, CInt(args(1)))
+    End Sub
+
+    <Fact>
+    Sub OctalRelaysKeepTheFollowedZoneToDigitsUpTo248()
+        Dim args() As Object = {"Relay 3", 4, 0, "14", Levels("AuthorityLevel=5/5", "Follows Zone=1/1")}
+        Assert.Equal(0, Display(Of frmOctalRelays7400)("clsOctalRelays7400_NET.clsOctalRelays7400",
+            Sub(f)
+                f.txtFollowZone.Text = "20x"
+                f.cmdOK.PerformClick()
+            End Sub, args))
+        Assert.Equal("14", args(3))
+
+        args = {"Relay 3", 3, 0, "05", Levels("AuthorityLevel=5/5", "Function=1/1", "Follows Zone=1/1")}
+        Assert.Equal(0, Display(Of frmOctalRelays7400)("clsOctalRelays7400_NET.clsOctalRelays7400",
+            Sub(f)
+                f.cmbType.SelectedIndex = 4
+                f.txtFollowZone.Text = "300"
+                f.cmdOK.PerformClick()
+            End Sub, args))
+        Assert.Equal("F8", args(3))
     End Sub
 
     <Fact>

@@ -159,6 +159,11 @@ Public Class PanelTests
         Assert.Equal(0, Display(Of frmTime)("clsTime_FirePanels_NET.clsTime_FirePanels",
             Sub(f)
                 shown = f.txtHour.Text & ":" & f.txtMinute.Text
+                ' A pasted hour past 23 is refused, and the dialog stays open.
+                f.txtHour.Text = "99"
+                f.cmdOK.PerformClick()
+                Assert.True(f.Visible)
+                f.txtHour.Text = "02"
                 f.txtMinute.Text = "30"
                 f.cmdOK.PerformClick()
             End Sub, args))

@@ -199,6 +199,25 @@ Public Class ZoneTests
     End Sub
 
     <Fact>
+    Sub ZoneType7400OpensOnTypeFiveOutsideTheWirelessBand()
+        Dim shown As Integer = -1
+        Dim args() As Object = {20, 0, 5, 0, Levels("AuthorityLevel=5/5", "Type=1/1")}
+        Assert.Equal(0, Display(Of frmZoneType7400)("clsZoneType7400_NET.clsZoneType7400",
+            Sub(f)
+                shown = f.cmbZoneType.SelectedIndex
+                f.cmdOK.PerformClick()
+            End Sub, args))
+        Assert.Equal(5, shown)
+        Assert.Equal(5, CInt(args(2)))
+
+        ' A wireless zone below 137 has one entry, which a stored 5 falls back to.
+        args = {3, 1, 5, 0, Levels("AuthorityLevel=5/5", "Type=1/1")}
+        Assert.Equal(0, Display(Of frmZoneType7400)("clsZoneType7400_NET.clsZoneType7400",
+            Sub(f) f.cmdOK.PerformClick(), args))
+        Assert.Equal(0, CInt(args(2)))
+    End Sub
+
+    <Fact>
     Sub ZoneType7400LocksTheTypeForAStricterEntry()
         Dim enabled As Boolean = True
         Dim args() As Object = {20, 0, 3, 0, Levels("AuthorityLevel=5/5", "Type=6/1")}

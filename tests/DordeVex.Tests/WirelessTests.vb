@@ -68,10 +68,13 @@ Public Class WirelessTests
                 f.cmbDevicetype.SelectedIndex = 5
                 f.btnOk.PerformClick()
                 Assert.True(f.Visible)
+                f.txtValue.Text = "1E5"
+                f.btnOk.PerformClick()
+                Assert.True(f.Visible)
                 f.txtValue.Text = "281474976710655"
                 f.btnOk.PerformClick()
             End Sub, args))
-        Assert.Single(Messages)
+        Assert.Equal(2, Messages.Count)
         Assert.Equal(8, CInt(args(0)))
         Assert.Equal(281474976710655L, CLng(args(1)))
     End Sub
@@ -106,6 +109,17 @@ Public Class WirelessTests
             End Sub, args))
         Assert.Equal(1, shown)
         Assert.Equal(8, CInt(args(0)))
+
+        ' Mapped points are the input numbers from 1: free inputs 0 and 3 are points 1 and 4.
+        args = {8, 4, 2, Free(32, 0, 3), Levels("AuthorityLevel=5/5")}
+        Assert.Equal(0, Display(Of frmWSNDeviceTypeOutput)("clsWSNDeviceTypeOutput_NET.clsWSNDeviceTypeOutput",
+            Sub(f)
+                shown = f.cmbMappedPoint.SelectedIndex
+                f.cmbMappedPoint.SelectedIndex = 0
+                f.btnOK.PerformClick()
+            End Sub, args))
+        Assert.Equal(1, shown)
+        Assert.Equal({1, 2}, {CInt(args(1)), CInt(args(2))})
     End Sub
 
     <Fact>
