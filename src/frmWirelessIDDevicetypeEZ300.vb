@@ -7,10 +7,7 @@ Friend Class frmWirelessIDDevicetypeEZ300
 	'****************************************************************
 	'*  Desc: *** This form is used by the RPS System.
 	Private Const Min As Double = 0.0#
-    ' Fix for DR 733422 revert Factory Default Overrite issue and changes made for DR 725468,738379
-    'CHG_BEGIN TFS 15206
     Private Const Max As Double = 281474976710655.0#
-    'CHG_END TFS 15206
 	
 	Private m_iStatus As Short
 	Private m_iType As Object 'Double
