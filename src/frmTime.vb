@@ -270,8 +270,6 @@ EventExitSub:
     End Sub
 
 	Private Sub txtHour_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtHour.Leave
-        Dim tmpint As Short
-
         On Error GoTo ErrorHandler
         If txtHour.Text = "" Then
             txtHour.Text = CStr(0)
@@ -279,7 +277,6 @@ EventExitSub:
         ' Pads a single digit, so "7" becomes "07". An empty box has already been set to "0", so
         ' it ends as "00".
         txtHour.Text = VB6.Format(txtHour.Text, "00")
-        tmpint = Val(txtHour.Text) * 60 + Val(txtMinute.Text)
         If Val(txtHour.Text) < 0 Or Val(txtHour.Text) > 23 Or Val(txtHour.Text) Mod 1 <> 0 Then
             txtHour.Text = LastGoodHour
         End If
@@ -372,14 +369,11 @@ EventExitSub:
     End Sub
 
 	Private Sub txtMinute_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMinute.Leave
-        Dim tmpint As Short
-
         On Error GoTo ErrorHandler
         If txtMinute.Text = "" Then
             txtMinute.Text = CStr(0)
         End If
         txtMinute.Text = VB6.Format(txtMinute.Text, "00")
-        tmpint = Val(txtHour.Text) * 60 + Val(txtMinute.Text)
         If Val(txtMinute.Text) < 0 Or Val(txtMinute.Text) > 59 Or Val(txtMinute.Text) Mod 1 <> 0 Then
             txtMinute.Text = LastGoodMinute
         End If
