@@ -26,10 +26,9 @@ Friend Class frmWirelessIDDevicetypeEZ300
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         On Error Resume Next
-        ' The ID must be numeric, between Min and Max, and contain no "e", period, comma or space,
-        ' so only whole digit strings pass. Max is 281474976710655, fifteen digits, which fits the
-        ' MaxLength of 15 set in Display.
-        If IsNumeric(txtValue.Text) And Val(txtValue.Text) >= Min And Val(txtValue.Text) <= Max And InStr(txtValue.Text, "e") = 0 And InStr(txtValue.Text, ".") = 0 And InStr(txtValue.Text, ",") = 0 And InStr(txtValue.Text, " ") = 0 And Not (txtValue.Text Like "*[!0-9]*") Then
+        ' The ID must be digits only, between Min and Max. Max is 281474976710655, fifteen digits,
+        ' which fits the MaxLength of 15 set in Display.
+        If IsNumeric(txtValue.Text) And Val(txtValue.Text) >= Min And Val(txtValue.Text) <= Max And Not (txtValue.Text Like "*[!0-9]*") Then
             ' A zero ID is accepted only for the first list entry; every other device type needs a
             ' non-zero ID.
             If (cmbDevicetype.SelectedIndex) <> 0 And (CDbl(txtValue.Text) = 0) Then

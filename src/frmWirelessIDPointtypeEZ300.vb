@@ -35,9 +35,9 @@ Friend Class frmWirelessIDPointtypeEZ300
         On Error Resume Next
         
         
-        ' IsNumeric also accepts exponents, decimals, thousands separators and inner spaces, so
-        ' those characters are rejected here too. Only whole numbers from Min to Max get through.
-        If IsNumeric(txtValue.Text) And Val(txtValue.Text) >= Min And Val(txtValue.Text) <= Max And InStr(txtValue.Text, "e") = 0 And InStr(txtValue.Text, ".") = 0 And InStr(txtValue.Text, ",") = 0 And InStr(txtValue.Text, " ") = 0 And Not (txtValue.Text Like "*[!0-9]*") Then
+        ' IsNumeric also accepts exponents, hex prefixes, decimals, thousands separators and inner
+        ' spaces, so only digits are let through, from Min to Max.
+        If IsNumeric(txtValue.Text) And Val(txtValue.Text) >= Min And Val(txtValue.Text) <= Max And Not (txtValue.Text Like "*[!0-9]*") Then
             m_iStatus = 1
             ' Hiding ends ShowDialog so Display can read the controls. Status 1 is the only value
             ' Display treats as OK.
