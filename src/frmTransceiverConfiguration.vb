@@ -88,7 +88,7 @@ Friend Class frmTransceiverConfiguration
         m_iStatus = CANCEL_CLICKED
         Me.ShowDialog()
 
-        If m_iStatus = 1 Then
+        If m_iStatus = OK_CLICKED Then
             If fraInertiaSensor.Enabled Then
                 ' Indexes 0 to 3 are stored as they are, and higher indexes get 4 added. For
                 ' example, index 5 becomes 9.
