@@ -137,7 +137,7 @@ Friend Class frmRelayParams2000
         '****************************************************************
         ShowDialog()
         ' Hide from either button ends ShowDialog. Only OK writes results back.
-        If m_iStatus = 1 Then
+        If m_iStatus = vbOK Then
             FunctionCode = cmbFunction.SelectedIndex
 
             If m_PanelType = modPanelTypes.ePanelType.pnl2012 And FunctionCode = 23 Then
