@@ -95,6 +95,7 @@ Friend Class frmCustomWirelessIDValidation
             Next
         End If
 
+        m_iStatus = 2 'cancel, until OK is pressed
         Call Me.ShowDialog()
 
         ' Only OK writes values back; on cancel or when the window is closed the ByRef arguments
@@ -200,6 +201,7 @@ PROC_ERR:
         End With
 
         With Me.cmbPointtype
+            .Items.Clear()
             .Items.Add(GetMultiString(10943)) 'PT_OUTPUT
             .Items.Add(GetMultiString(10944)) 'PT_HOLD_VALUE
             .Items.Add(GetMultiString(10945)) 'PT_ANALOG_OUTPUT

@@ -17,12 +17,13 @@ Module Dialogs
         Return CType(Host.Host.Parse("sec:" & String.Join(",", entries)), Collection)
     End Function
 
-    ''' <summary>Creates the class as the host does and calls Display late-bound; once the dialog of
+    ''' <summary>Creates the class as the host does (or takes the form given instead of a ProgId) and
+    ''' calls Display late-bound; once the dialog of
     ''' type TForm is open, drive(form) runs on it. A message box is closed and its text kept in
     ''' Messages (by a second timer: a timer does not tick again while its own handler waits on a
     ''' modal box); a failure in drive, or 20 seconds, closes every open form. The arguments come
     ''' back changed.</summary>
-    Function Display(Of TForm As Form)(ByVal progId As String, ByVal drive As Action(Of TForm), ByVal ParamArray args() As Object) As Integer
+    Function Display(Of TForm As Form)(ByVal progId As Object, ByVal drive As Action(Of TForm), ByVal ParamArray args() As Object) As Integer
         InstallHostSettings()
         Messages.Clear()
         Dim driven = False
@@ -54,7 +55,7 @@ Module Dialogs
         driver.Start()
         closer.Start()
         Try
-            Dim result = CInt(CompilerServices.NewLateBinding.LateCall(CreateObject(progId), Nothing, "Display", args, Nothing, Nothing,
+            Dim result = CInt(CompilerServices.NewLateBinding.LateCall(If(TypeOf progId Is String, CreateObject(progId), progId), Nothing, "Display", args, Nothing, Nothing,
                                                                     Enumerable.Repeat(True, args.Length).ToArray(), False))
             If failure IsNot Nothing Then Throw New Exception("driving the dialog failed", failure)
             Return result

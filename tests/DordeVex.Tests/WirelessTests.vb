@@ -20,6 +20,17 @@ Public Class WirelessTests
             End Sub, args))
         Assert.Equal(1, shown)
         Assert.Equal({8, 12, 2, 0}, {CInt(args(0)), CInt(args(1)), CInt(args(2)), CInt(args(4))})
+
+        ' The same form shown again after an OK lists each point type once, and closing it is no OK.
+        Dim form As New frmCustomWirelessIDValidation
+        Dim listed As Integer
+        Display(Of frmCustomWirelessIDValidation)(form, Sub(f) f.cmdOK.PerformClick(), args)
+        Assert.Equal(1, Display(Of frmCustomWirelessIDValidation)(form,
+            Sub(f)
+                listed = f.cmbPointtype.Items.Count
+                f.Close()
+            End Sub, args))
+        Assert.Equal(12, listed)
     End Sub
 
     <Fact>
