@@ -89,7 +89,7 @@ Partial Class frmWirelessSensorSensitivity
 		Me.cmbType2.Name = "cmbType2"
 		Me.CmdCancel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.CmdCancel.Text = "&OK"
-		Me.AcceptButton = Me.CmdCancel
+		Me.AcceptButton = Me.CmdOK
 		Me.CmdCancel.Size = New System.Drawing.Size(81, 25)
 		Me.CmdCancel.Location = New System.Drawing.Point(112, 80)
 		Me.CmdCancel.TabIndex = 2
@@ -103,7 +103,7 @@ Partial Class frmWirelessSensorSensitivity
 		Me.CmdCancel.TabStop = True
 		Me.CmdCancel.Name = "CmdCancel"
 		Me.CmdOK.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.CancelButton = Me.CmdOK
+		Me.CancelButton = Me.CmdCancel
 		Me.CmdOK.Text = "&Cancel"
 		Me.CmdOK.Size = New System.Drawing.Size(81, 25)
 		Me.CmdOK.Location = New System.Drawing.Point(208, 80)

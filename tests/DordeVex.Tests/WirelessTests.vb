@@ -133,6 +133,27 @@ Public Class WirelessTests
         Assert.Equal({1, 2}, {CInt(args(1)), CInt(args(2))})
     End Sub
 
+    ''' <summary>frmWirelessSensorSensitivity, which no class opens: Enter in the list (handled by
+    ''' the form's ProcessDialogKey, as a key press is) confirms the choice, and Escape cancels.</summary>
+    <Fact>
+    Sub WirelessSensorSensitivityTakesEnterAsOKAndEscapeAsCancel()
+        Dim press = Sub(f As Form, key As Keys) GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {key})
+        Dim args() As Object = {CShort(2), 3, Levels("AuthorityLevel=5/5")}
+        Assert.Equal(0, Display(Of frmWirelessSensorSensitivity)(New frmWirelessSensorSensitivity,
+            Sub(f)
+                f.cmbType2.Focus()
+                f.cmbType2.SelectedIndex = 5
+                press(f, Keys.Enter)
+            End Sub, args))
+        Assert.Equal(5, CInt(args(1)))
+        Assert.Equal(1, Display(Of frmWirelessSensorSensitivity)(New frmWirelessSensorSensitivity,
+            Sub(f)
+                f.cmbType2.SelectedIndex = 1
+                press(f, Keys.Escape)
+            End Sub, args))
+        Assert.Equal(5, CInt(args(1)))
+    End Sub
+
     <Fact>
     Sub WSNSensorSensitivityMapsMotionAndInertiaIndexes()
         Dim args() As Object = {CShort(NET_RpsTLB.dsMOTIONSENSITIVITY), 4}
