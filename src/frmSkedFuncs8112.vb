@@ -567,7 +567,7 @@ ERROR_mDisplay:
 				
 				.Items.Add("156  " & modGeneral.GetMultiString(1577))
 				
-				sString = modGeneral.GetMultiString(1877)
+				sString = modGeneral.GetMultiString(1878)
 				For cCntr = 157 To 163
 					.Items.Add(CStr(cCntr) & "  " & modGeneral.ReplaceVariable(sString, "LEVEL", CStr(cCntr - 156)))
 				Next cCntr

@@ -10,9 +10,11 @@ Public Class Schedule8112Tests
     <Fact>
     Sub Schedule8112AHandsBackTimeDaysAndFunction()
         Dim sundayChecked As Boolean
+        Dim described As New List(Of String)
         Dim args() As Object = {17, 2, "08:30", 0, 5, "011", DayLevels()}
         Assert.Equal(0, Display(Of frmSkedFuncs8112)("clsSkedFunc_8112A_NET.clsSkedFunc_8112A",
             Sub(f)
+                described = f.cmbSkedCode.Items.Cast(Of Object)().Select(Function(i) CStr(i)).Where(Function(i) i.StartsWith("149  ") OrElse i.StartsWith("157  ")).Select(Function(i) i.Substring(5)).ToList()
                 sundayChecked = f.chkDOW(0).Checked
                 Assert.True(f.optDOW.Checked)
                 ' CheckState, as a click sets it: Mono raises CheckStateChanged for it alone.
@@ -23,6 +25,8 @@ Public Class Schedule8112Tests
                 f.cmdOK.PerformClick()
             End Sub, args))
         Assert.True(sundayChecked)
+        ' Codes 149 and 157 start two level blocks, each with its own text.
+        Assert.Equal(2, described.Distinct().Count())
         Assert.Equal(2, CInt(args(1)))
         Assert.Equal("09:30", args(2))
         Assert.Equal(5 + 64, CInt(args(4)))
