@@ -21,7 +21,7 @@ Module modGeneral
 	Public Function InitApplicationVariables() As Integer
 		On Error GoTo ErrHandler
 		
-        gWarningLevel = CShort(ReadFromRegistry(APP_NAME, "Setup", "WarningLevel", ""))
+        gWarningLevel = CShort(ReadFromRegistry(APP_NAME, "Setup", "WarningLevel", "0"))
         gErrObj = New ErrorObject.clsErrorObject
         'UPGRADE_WARNING: Couldn't resolve default property of object gErrObj.AppName. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         gErrObj.AppName = APP_NAME

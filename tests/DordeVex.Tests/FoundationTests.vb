@@ -69,10 +69,11 @@ Public Class ModuleTests
             Assert.Equal(CShort(3), modGeneral.gWarningLevel)
             Assert.NotNull(modDbObj.gDbObj)
 
-            ' A missing value reads as "", which is no number: the error is returned.
+            ' A missing value is level 0, as the host writes it.
             modGeneral.gErrObj = Nothing
             setup.DeleteValue("WarningLevel")
-            Assert.Equal(13, modGeneral.InitApplicationVariables())
+            Assert.Equal(0, modGeneral.InitApplicationVariables())
+            Assert.Equal(CShort(0), modGeneral.gWarningLevel)
             setup.SetValue("WarningLevel", "0")
         End Using
     End Sub
